@@ -124,7 +124,7 @@ Public Class frmIXNEBEX
             ' Drops TopMost so the message box and the settings dialog are not hidden behind this
             ' window.
             TopMost = False
-            XtraMessageBox.Show(Lang.GetText(Translation.msg.Txt_conn_nrRS232, IXNEBEXWorker.RS232.PortName), _
+            XtraMessageBox.Show(Lang.GetText(Translation.msg.MSG_ThermoHigroBar_NotConnected_on_port_0_Probably_IsBusy, IXNEBEXWorker.RS232.PortName), _
                                 Lang.GetText(Translation.msg.Title_err_connecting_RS232), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             mnuConfigIXNEBEX_ItemClick(Nothing, Nothing)
         End Try
@@ -238,7 +238,7 @@ Public Class frmIXNEBEX
         If Not e.CloseReason = CloseReason.UserClosing Then
             Return
         Else
-            Dim res As Boolean = XtraMessageBox.Show(Lang.GetText(Translation.msg.Txt_closing_program, Lang.GetText(Translation.msg.Txt_Close_program)), Lang.GetText(Translation.msg.Title_closing_program), MessageBoxButtons.YesNo) = DialogResult.Yes
+            Dim res As Boolean = XtraMessageBox.Show(Lang.GetText(Translation.msg.Question_Are_you_sure_you_wish_to_0, Lang.GetText(Translation.msg.Txt_Close_program)), Lang.GetText(Translation.msg.Title_closing_program), MessageBoxButtons.YesNo) = DialogResult.Yes
             If res Then
                 Return
             End If

@@ -75,7 +75,7 @@ Partial Public Class xfrmConfigThermoHigroBarometer
 
     Private Sub cmdIXNEBEXKalibracjaReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdIXNEBEXKalibracjaReset.Click
         ' Only Yes proceeds; No and Cancel both leave the calibration untouched.
-        If XtraMessageBox.Show(Configuration.Globals.Lang.GetText(Translation.msg.MSG_Are_you_sure, Configuration.Globals.Lang.GetText(Translation.msg.Txt_reset_calibration_parameters)), Configuration.Globals.Lang.GetText(Translation.msg.Title_Default_settings), MessageBoxButtons.YesNoCancel) <> Windows.Forms.DialogResult.Yes Then
+        If XtraMessageBox.Show(Configuration.Globals.Lang.GetText(Translation.msg.Question_Are_you_sure_you_wish_to_0, Configuration.Globals.Lang.GetText(Translation.msg.Txt_reset_calibration_parameters)), Configuration.Globals.Lang.GetText(Translation.msg.Title_Default_settings), MessageBoxButtons.YesNoCancel) <> Windows.Forms.DialogResult.Yes Then
             Exit Sub
         End If
         If Configuration.Globals.Config.DirectModule Then

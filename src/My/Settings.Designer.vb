@@ -43,6 +43,30 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("2000-01-01 00:00:00")>  _
+        Public Property LastMeasureTime() As Date
+            Get
+                Return CType(Me("LastMeasureTime"),Date)
+            End Get
+            Set
+                Me("LastMeasureTime") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property LastDatabaseName() As String
+            Get
+                Return CType(Me("LastDatabaseName"),String)
+            End Get
+            Set
+                Me("LastDatabaseName") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

@@ -1,0 +1,25 @@
+Imports System.Threading
+
+Public Class StartTests
+    ''' <summary>
+    ''' With no device on the configured port: the RS-232 error, then the configuration dialog,
+    ''' then the main window with its clock running.
+    ''' </summary>
+    <Fact>
+    Public Sub StartWithoutADeviceShowsTheErrorTheDialogAndTheMainWindow()
+        Using run As New ProgramRun(Sub(config) config.IXNEBEX.SerialPortName = "/dev/ttyNONE")
+            run.WaitForWindow("RS-232 connection failed")
+            ProgramRun.XDoTool("key Return")
+            run.WaitForWindow("Termo-higro-barometr")
+            Assert.False(run.HasWindow("RS-232 connection failed"))
+            run.Click("Zapisz")
+            run.WaitForWindow("IXNEBEX Single v\.1\.0\.0\.0")
+            Dim clock = run.WaitForWindow("[0-9]{2}:[0-9]{2}:[0-9]{2} ")
+            Dim time = ProgramRun.WindowName(clock)
+            Thread.Sleep(1500)
+            Assert.NotEqual(time, ProgramRun.WindowName(clock))
+            Assert.False(run.HasWindow("Termo-higro-barometr"))
+            Assert.Contains("Uruchamianie", IO.File.ReadAllText(Path.Combine(run.Folder, "Log_Current.log")))
+        End Using
+    End Sub
+End Class
