@@ -15,7 +15,7 @@ Public Class SplashScreen1
         Text = My.Application.Info.Title
         Dim title As New Label With {.Text = My.Application.Info.Title, .ForeColor = Color.LightBlue, .Dock = DockStyle.Top, .Height = 60,
                                      .Font = New Font("Arial", 20, FontStyle.Bold), .TextAlign = ContentAlignment.MiddleCenter}
-        Dim version As New Label With {.Text = String.Format("{0} {1}", My.Application.Info.Version, My.Application.Info.Copyright),
+        Dim version As New Label With {.Text = My.Application.Info.Version.ToString(),
                                        .ForeColor = Color.Khaki, .Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter}
         Controls.Add(version)
         Controls.Add(title)

@@ -3,7 +3,7 @@
 ''' </summary>
 Public Class frmDebug
     Inherits Form
-    Private ReadOnly lstFrames As New ListBox With {.Dock = DockStyle.Fill, .Font = New Font(FontFamily.GenericMonospace, 9),
+    Friend ReadOnly lstFrames As New ListBox With {.Dock = DockStyle.Fill, .Font = New Font(FontFamily.GenericMonospace, 9),
                                                      .HorizontalScrollbar = True, .IntegralHeight = False}
 
     Public Sub New()
@@ -14,13 +14,14 @@ Public Class frmDebug
         AddHandler DebugSupport.Odebrany, AddressOf AddFrame
     End Sub
 
-    ''' <summary>Frames come from the serial port's thread, so the list is filled on the UI thread.</summary>
+    ''' <summary>
+    ''' Frames come from the serial port's thread, so the list is filled on the UI thread. The
+    ''' newest frame goes on top, so the list never scrolls (under Mono, scrolling while another
+    ''' window runs its own UI thread, as the live chart does, can hang).
+    ''' </summary>
     Private Sub AddFrame(ByVal txt As String)
         If Not IsHandleCreated OrElse IsDisposed Then Return
-        BeginInvoke(New Action(Sub()
-                                   lstFrames.Items.Add(String.Format("{0:HH:mm:ss.fff} {1}", Now, txt.TrimEnd()))
-                                   lstFrames.TopIndex = lstFrames.Items.Count - 1
-                               End Sub))
+        BeginInvoke(New Action(Sub() lstFrames.Items.Insert(0, String.Format("{0:HH:mm:ss.fff} {1}", Now, txt.TrimEnd()))))
     End Sub
 
     Protected Overrides Sub OnFormClosed(ByVal e As FormClosedEventArgs)

@@ -10,7 +10,7 @@ Imports IXNEBEX.ThermoHigroBarometers
 Public Class xfrmChart
     Inherits DevExpress.XtraEditors.XtraForm
     Private Const MaxPoints As Integer = 1800
-    Private ReadOnly Chart1 As New Chart With {.Dock = DockStyle.Fill, .BackColor = Color.WhiteSmoke}
+    Friend ReadOnly Chart1 As New Chart With {.Dock = DockStyle.Fill, .BackColor = Color.WhiteSmoke}
 
     Public Sub New()
         Text = "Wykres pomiarów"

@@ -11,17 +11,47 @@ Public NotInheritable Class ProgramRun
     Implements IDisposable
     Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "ixnebex-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly _process As Process
+    Private _socat, _device As Process
 
     ''' <param name="configure">Changes the settings file that the program reads at start.</param>
-    Public Sub New(configure As Action(Of Config))
-        Copy(Path.GetDirectoryName(GetType(ProgramRun).Assembly.Location), Folder)
+    ''' <param name="device">
+    ''' The device stand-in's readings (water air humidity pressure), to start it on a
+    ''' pseudo-terminal pair whose other end becomes the program's port; Nothing for no device.
+    ''' </param>
+    Public Sub New(configure As Action(Of Config), Optional device As String = Nothing)
+        Dim build = Path.GetDirectoryName(GetType(ProgramRun).Assembly.Location)
+        Copy(build, Folder)
         Globals.LoadConfig(Path.Combine(Folder, "AppConfig.bin"))
-        configure(Globals.Config)
-        Globals.Config.Save("")
         Dim start As New ProcessStartInfo("mono", "IXNEBEX.exe") With {.WorkingDirectory = Folder, .UseShellExecute = False}
         start.EnvironmentVariables("MONO_IOMAP") = "all"
+        If device IsNot Nothing Then
+            Dim stubs = Path.GetFullPath(Path.Combine(build, "..", "..", "..", "..", "stubs", "Device", "bin", "Debug", "net48"))
+            Dim deviceEnd = Path.Combine(Folder, "device")
+            Globals.Config.IXNEBEX.SerialPortName = Path.Combine(Folder, "ttyUSB9")
+            _socat = Process.Start("socat", String.Format("pty,raw,echo=0,link={0} pty,raw,echo=0,link={1}", deviceEnd, Globals.Config.IXNEBEX.SerialPortName))
+            Do Until IO.File.Exists(deviceEnd)
+                Thread.Sleep(50)
+            Loop
+            _device = Process.Start("mono", String.Format("{0} {1} {2}", Path.Combine(stubs, "Device.exe"), deviceEnd, device))
+            start.EnvironmentVariables("LD_PRELOAD") = Path.Combine(stubs, "libptymodem.so")
+        End If
+        configure(Globals.Config)
+        Globals.Config.Save("")
         _process = Process.Start(start)
     End Sub
+
+    ''' <summary>The device stops answering.</summary>
+    Public Sub StopDevice()
+        _device.Kill()
+        _device.WaitForExit()
+    End Sub
+
+    ''' <summary>Whether the program ends within five seconds.</summary>
+    Public ReadOnly Property HasExited As Boolean
+        Get
+            Return _process.WaitForExit(5000)
+        End Get
+    End Property
 
     Private Shared Sub Copy(source As String, target As String)
         Directory.CreateDirectory(target)
@@ -59,7 +89,11 @@ Public NotInheritable Class ProgramRun
 
     ''' <summary>Clicks the program's control with this text (Mono gives each control a window).</summary>
     Public Sub Click(text As String)
-        XDoTool(String.Format("mousemove --window {0} 8 8 click 1", WaitForWindow(text)))
+        Click(WaitForWindow(text), 8, 8)
+    End Sub
+
+    Public Shared Sub Click(window As String, x As Integer, y As Integer)
+        XDoTool(String.Format("mousemove --window {0} {1} {2} click 1", window, x, y))
     End Sub
 
     Public Shared Function WindowName(window As String) As String
@@ -67,8 +101,10 @@ Public NotInheritable Class ProgramRun
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Not _process.HasExited Then _process.Kill()
-        _process.WaitForExit()
+        For Each started In {_process, _device, _socat}
+            If started IsNot Nothing AndAlso Not started.HasExited Then started.Kill()
+            If started IsNot Nothing Then started.WaitForExit()
+        Next
         Directory.Delete(Folder, True)
     End Sub
 End Class

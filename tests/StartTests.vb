@@ -3,7 +3,7 @@ Imports System.Threading
 Public Class StartTests
     ''' <summary>
     ''' With no device on the configured port: the RS-232 error, then the configuration dialog,
-    ''' then the main window with its clock running.
+    ''' then the main window with its clock running, which closes once the user says yes.
     ''' </summary>
     <Fact>
     Public Sub StartWithoutADeviceShowsTheErrorTheDialogAndTheMainWindow()
@@ -20,6 +20,9 @@ Public Class StartTests
             Assert.NotEqual(time, ProgramRun.WindowName(clock))
             Assert.False(run.HasWindow("Termo-higro-barometr"))
             Assert.Contains("Uruchamianie", IO.File.ReadAllText(Path.Combine(run.Folder, "Log_Current.log")))
+            ProgramRun.Click(run.WaitForWindow("IXNEBEX Single v\.1\.0\.0\.0"), 315, 8)
+            run.Click("Yes")
+            Assert.True(run.HasExited)
         End Using
     End Sub
 End Class

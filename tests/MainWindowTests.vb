@@ -1,0 +1,23 @@
+Public Class MainWindowTests
+    ''' <summary>
+    ''' With the device stand-in on the configured port the main window shows its readings and
+    ''' the density; the close picture asks first; when the device stops answering the readings
+    ''' turn to dashes.
+    ''' </summary>
+    <Fact>
+    Public Sub ReadingsThenDashesWhenTheDeviceStops()
+        Using run As New ProgramRun(Sub(config) config.LimitsManager.WriteEnabled = False, "11.5 22.25 33.5 1001.5")
+            Dim main = run.WaitForWindow("IXNEBEX Single v\.1\.0\.0\.0")
+            For Each shown In {"1001\.5 ", "33\.5 ", "22\.25 ", "11\.50 ", "1\.1811 "}
+                run.WaitForWindow(shown)
+            Next
+            ProgramRun.Click(main, 315, 8)
+            run.WaitForWindow("Closing application")
+            run.Click("No")
+            Assert.False(run.HasExited)
+            run.StopDevice()
+            run.WaitForWindow("- ")
+            Assert.False(run.HasWindow("1001\.5 "))
+        End Using
+    End Sub
+End Class
