@@ -28,6 +28,8 @@ Friend Class Program
     ' localized text is requested.
     Dim polish As New PolishLocalizer()
     DevExpress.XtraEditors.Controls.Localizer.Active = polish
+    DevExpress.XtraReports.Localization.ReportLocalizer.Active = New ReportDesignerLocalizerPL()
+    DevExpress.XtraPrinting.Localization.PreviewLocalizer.Active = New ReportPreviewLocalizerPL()
 
 
     SplashScreen1.Show()

@@ -221,10 +221,20 @@ Namespace DevExpress.XtraEditors.Mask
 End Namespace
 
 Namespace DevExpress.XtraEditors.Repository
-    ''' <summary>Editor settings, shared by every editor's Properties.</summary>
+    ''' <summary>
+    ''' Editor settings, shared by every editor's Properties. Between BeginInit and EndInit (the
+    ''' designer's initialisation) the editor raises no change events.
+    ''' </summary>
     Public Class RepositoryItem
         Inherits Component
         Implements ISupportInitialize
+        Private _initialising As Integer
+
+        Friend ReadOnly Property IsLoading As Boolean
+            Get
+                Return _initialising > 0
+            End Get
+        End Property
 
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
@@ -235,9 +245,11 @@ Namespace DevExpress.XtraEditors.Repository
         Public Overridable Property [ReadOnly] As Boolean
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            _initialising += 1
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            _initialising -= 1
         End Sub
     End Class
 
@@ -636,6 +648,10 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
+        Protected Overrides Sub OnCheckedChanged(e As EventArgs)
+            If Not Properties.IsLoading Then MyBase.OnCheckedChanged(e)
+        End Sub
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
@@ -761,6 +777,10 @@ Namespace DevExpress.XtraEditors
                 Text = If(value Is Nothing, "", value.ToString())
             End Set
         End Property
+
+        Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
+            If Not Properties.IsLoading Then MyBase.OnSelectedIndexChanged(e)
+        End Sub
     End Class
 
     Public Class PictureEdit
@@ -877,7 +897,7 @@ Namespace DevExpress.XtraEditors
 
         Protected Overrides Sub OnValueChanged(e As EventArgs)
             MyBase.OnValueChanged(e)
-            RaiseEvent EditValueChanged(Me, e)
+            If Not Properties.IsLoading Then RaiseEvent EditValueChanged(Me, e)
         End Sub
     End Class
 
