@@ -111,13 +111,14 @@ Partial Public Class xfrmConfigThermoHigroBarometer
     End Sub
 
     Private Sub Check_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles bedTAirHigh.ButtonClick, bedTAirLow.ButtonClick, bedPressureHigh.ButtonClick, bedPressureLow.ButtonClick, bedHumidityHigh.ButtonClick, bedHumidityLow.ButtonClick, bedTWaterLow.ButtonClick, bedTWaterHigh.ButtonClick
-        ' The button's Kind doubles as the threshold's on/off state. Delete with a white
-        ' background marks it on, and Ellipsis with grey marks it off.
-        If e.Button.Kind = ButtonPredefines.Ellipsis Then
-            e.Button.Kind = ButtonPredefines.Delete
+        ' The button's Kind doubles as the threshold's on/off state, as SetButtonEdit and
+        ' SetLimit read it. Left with a white background marks it on, and Right with grey marks
+        ' it off.
+        If e.Button.Kind = ButtonPredefines.Right Then
+            e.Button.Kind = ButtonPredefines.Left
             DirectCast(sender, ButtonEdit).BackColor = Color.White
         Else
-            e.Button.Kind = ButtonPredefines.Ellipsis
+            e.Button.Kind = ButtonPredefines.Right
             DirectCast(sender, ButtonEdit).BackColor = Color.Gainsboro
         End If
     End Sub

@@ -9,8 +9,7 @@ Public Class ArchiveTests
     Private ReadOnly device As New ThermoHigroBarometerRendatro()
 
     Public Sub New()
-        Globals.LoadConfig(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".bin"))
-        Globals.Lang = New Translation(Path.Combine(Path.GetTempPath(), "missing.lng"), False, True)
+        ProgramState.Fresh()
         With Globals.Config.LimitsManager
             .WriteEnabled = True
             .TimeInterval = 0

@@ -12,8 +12,8 @@ Public Class MainWindowTests
                 run.WaitForWindow(shown)
             Next
             ProgramRun.Click(main, 315, 8)
-            run.WaitForWindow("Closing application")
-            run.Click("No")
+            run.WaitForWindow("Zamykanie programu")
+            run.Click("Nie")
             Assert.False(run.HasExited)
             run.StopDevice()
             run.WaitForWindow("- ")

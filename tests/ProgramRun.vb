@@ -11,7 +11,7 @@ Public NotInheritable Class ProgramRun
     Implements IDisposable
     Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "ixnebex-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly _process As Process
-    Private _socat, _device As Process
+    Private ReadOnly _device As DeviceLink
 
     ''' <param name="configure">Changes the settings file that the program reads at start.</param>
     ''' <param name="device">
@@ -19,21 +19,14 @@ Public NotInheritable Class ProgramRun
     ''' pseudo-terminal pair whose other end becomes the program's port; Nothing for no device.
     ''' </param>
     Public Sub New(configure As Action(Of Config), Optional device As String = Nothing)
-        Dim build = Path.GetDirectoryName(GetType(ProgramRun).Assembly.Location)
-        Copy(build, Folder)
+        Copy(Path.GetDirectoryName(GetType(ProgramRun).Assembly.Location), Folder)
         Globals.LoadConfig(Path.Combine(Folder, "AppConfig.bin"))
         Dim start As New ProcessStartInfo("mono", "IXNEBEX.exe") With {.WorkingDirectory = Folder, .UseShellExecute = False}
         start.EnvironmentVariables("MONO_IOMAP") = "all"
         If device IsNot Nothing Then
-            Dim stubs = Path.GetFullPath(Path.Combine(build, "..", "..", "..", "..", "stubs", "Device", "bin", "Debug", "net48"))
-            Dim deviceEnd = Path.Combine(Folder, "device")
-            Globals.Config.IXNEBEX.SerialPortName = Path.Combine(Folder, "ttyUSB9")
-            _socat = Process.Start("socat", String.Format("pty,raw,echo=0,link={0} pty,raw,echo=0,link={1}", deviceEnd, Globals.Config.IXNEBEX.SerialPortName))
-            Do Until IO.File.Exists(deviceEnd)
-                Thread.Sleep(50)
-            Loop
-            _device = Process.Start("mono", String.Format("{0} {1} {2}", Path.Combine(stubs, "Device.exe"), deviceEnd, device))
-            start.EnvironmentVariables("LD_PRELOAD") = Path.Combine(stubs, "libptymodem.so")
+            _device = New DeviceLink(Folder, device)
+            Globals.Config.IXNEBEX.SerialPortName = _device.Port
+            start.EnvironmentVariables("LD_PRELOAD") = DeviceLink.PtyModem
         End If
         configure(Globals.Config)
         Globals.Config.Save("")
@@ -42,8 +35,7 @@ Public NotInheritable Class ProgramRun
 
     ''' <summary>The device stops answering.</summary>
     Public Sub StopDevice()
-        _device.Kill()
-        _device.WaitForExit()
+        _device.StopDevice()
     End Sub
 
     ''' <summary>Whether the program ends within five seconds.</summary>
@@ -101,10 +93,9 @@ Public NotInheritable Class ProgramRun
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each started In {_process, _device, _socat}
-            If started IsNot Nothing AndAlso Not started.HasExited Then started.Kill()
-            If started IsNot Nothing Then started.WaitForExit()
-        Next
+        If Not _process.HasExited Then _process.Kill()
+        _process.WaitForExit()
+        If _device IsNot Nothing Then _device.Dispose()
         Directory.Delete(Folder, True)
     End Sub
 End Class

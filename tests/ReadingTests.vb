@@ -9,12 +9,7 @@ Public Class ReadingTests
     Private ReadOnly device As ThermoHigroBarometerRendatro
 
     Public Sub New()
-        Globals.LoadConfig(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".bin"))
-        If Program.UDP Is Nothing Then
-            Program.UDP = New UDPSocket(4041)
-            Program.UDP.Start()
-        End If
-        Globals.Lang = New Translation(Path.Combine(Path.GetTempPath(), "missing.lng"), False, True)
+        ProgramState.Fresh()
         device = New ThermoHigroBarometerRendatro()
     End Sub
 

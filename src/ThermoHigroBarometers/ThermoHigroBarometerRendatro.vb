@@ -214,6 +214,7 @@ Public Class ThermoHigroBarometerRendatro
                             OnSensorChange(SupportedSensors.WaterThemperatureID, CDec(valTemp))
                             RaiseEvent NewMeasure(valHum, valpow, valair, valTemp, GestoscPowietrzaDirectModule)
                             OnSensorsRefreshed()
+                            OnOdczytWszystkichCzujnikow(frame)
 
 
                         Case "1" ' KONFIGURACJA URZĄDZENIA ZOSTAŁA ODCZYTANA

@@ -16,10 +16,12 @@ Module Device
         If args.Length >= 5 Then readings = args.Skip(1).Take(4).Select(Function(a) Double.Parse(a, CultureInfo.InvariantCulture)).ToArray()
         ' Raw and without echo, whoever had the terminal before.
         Process.Start("stty", "-F " & args(0) & " raw -echo").WaitForExit()
-        Using port As New FileStream(args(0), FileMode.Open, FileAccess.ReadWrite)
+        ' A stream each way: Mono's read-write FileStream on a terminal writes back what it read.
+        Using input As New FileStream(args(0), FileMode.Open, FileAccess.Read, FileShare.ReadWrite),
+              port As New FileStream(args(0), FileMode.Open, FileAccess.Write, FileShare.ReadWrite)
             Dim line As New List(Of Byte)
             Do
-                Dim b = port.ReadByte()
+                Dim b = input.ReadByte()
                 If b < 0 Then Return
                 line.Add(CByte(b))
                 If b <> 10 Then Continue Do
