@@ -43,9 +43,10 @@ Public Class PostgreSQL
                 If id > 0 Then czujnikiID.Add(nr_czujnika, id)
             End If
         Next
-        Czujniki = czujnikiID
+        ' Qualified: the parameter czujniki would otherwise take the name, case aside.
+        PostgreSQL.Czujniki = czujnikiID
         _CanInsert = czujnikiID.Count > 0
-        Return Czujniki.Count
+        Return PostgreSQL.Czujniki.Count
     End Function
 
     Public Shared Function InsertPomiar(czujnik As Integer, wilgotnosc As Double, cisnienie As Double, tempPowietrza As Double, tempWody As Double) As Boolean
