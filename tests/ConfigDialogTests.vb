@@ -109,9 +109,16 @@ Public Class ConfigDialogTests
             dialog.TabControl.SelectedTabPage = dialog.xtabKalibracja
             Assert.Same(dialog.xtabKalibracja, dialog.TabControl.SelectedTabPage)
 
+            ' Each request waits for the answer to the last: a write discards what is not sent yet.
+            Dim answered = False
+            Dim answer As ThermoHigroBarometerBase.DelegateReceived = Sub(frame) answered = True
+            Dim device = Globals.IXNEBEXWorker.IXNEBEX
+            AddHandler device.ModulGotowyDoKonfiguracji, answer
+            AddHandler device.ZapisanoOffsetyCzujnika, answer
             If Not direct Then
                 Assert.False(dialog.cmdIXNEBEXKalibracjaOdczytaj.Enabled)
                 dialog.btnInicjalizacja.PerformClick()
+                Dialogs.WaitFor(Function() answered)
                 Globals.IXNEBEXWorker.Write(IxnebexCommands.GetWartosciCzujnikow())
                 Dialogs.WaitFor(Function() dialog.cmdIXNEBEXKalibracjaOdczytaj.Enabled)
             End If
@@ -126,7 +133,9 @@ Public Class ConfigDialogTests
             For i = 0 To 3
                 dialog.tlstCalibrPrms.Nodes(i)("Value") = values(i)
             Next
+            answered = False
             dialog.cmdIXNEBEXKalibracjaUstaw.PerformClick()
+            Dialogs.WaitFor(Function() answered)
             dialog.tlstCalibrPrms.ClearNodes()
             dialog.cmdIXNEBEXKalibracjaOdczytaj.PerformClick()
             Dialogs.WaitFor(Function() dialog.tlstCalibrPrms.Nodes.Count = 4)

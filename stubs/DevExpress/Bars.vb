@@ -60,30 +60,19 @@ Namespace DevExpress.XtraBars
         Inherits BarItem
     End Class
 
-    Public Class BarItems
-        Inherits Collection(Of BarItem)
-
-        Public Sub AddRange(items As BarItem())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
-    End Class
-
     Public Class BarDockControl
         Inherits Control
     End Class
 
     Public Class BarManager
-        Inherits Component
-        Implements ISupportInitialize
+        Inherits InitializedComponent
 
         Public Sub New(container As IContainer)
             container.Add(Me)
         End Sub
 
         Public ReadOnly Property DockControls As New List(Of BarDockControl)
-        Public ReadOnly Property Items As New BarItems
+        Public ReadOnly Property Items As New ItemList(Of BarItem)
         Public Property Form As Control
         Public Property MaxItemId As Integer
         Public Property AllowCustomization As Boolean
@@ -93,12 +82,6 @@ Namespace DevExpress.XtraBars
             AddHandler control.MouseUp, Sub(sender, e)
                                             If e.Button = MouseButtons.Right Then menu.ShowPopup(control.PointToScreen(e.Location))
                                         End Sub
-        End Sub
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 
@@ -110,26 +93,15 @@ Namespace DevExpress.XtraBars
         Public ReadOnly Property Item As BarItem
     End Class
 
-    Public Class LinksInfo
-        Inherits Collection(Of LinkPersistInfo)
-
-        Public Sub AddRange(links As LinkPersistInfo())
-            For Each l In links
-                Add(l)
-            Next
-        End Sub
-    End Class
-
     ''' <summary>Shows the captions and glyphs of its links; a click raises the item's ItemClick.</summary>
     Public Class PopupMenu
-        Inherits Component
-        Implements ISupportInitialize
+        Inherits InitializedComponent
 
         Public Sub New(container As IContainer)
             container.Add(Me)
         End Sub
 
-        Public ReadOnly Property LinksPersistInfo As New LinksInfo
+        Public ReadOnly Property LinksPersistInfo As New ItemList(Of LinkPersistInfo)
         Public Property Manager As BarManager
         Public Property Name As String
         Public Property ShowCaption As Boolean
@@ -141,12 +113,6 @@ Namespace DevExpress.XtraBars
                 menu.Items.Add(item.Caption, item.Glyph, Sub() item.PerformClick())
             Next
             menu.Show(position)
-        End Sub
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 End Namespace

@@ -117,8 +117,7 @@ Namespace DevExpress.Utils
     End Class
 
     Public Class ImageCollection
-        Inherits Component
-        Implements ISupportInitialize
+        Inherits InitializedComponent
 
         Public Sub New(container As IContainer)
             container.Add(Me)
@@ -126,6 +125,23 @@ Namespace DevExpress.Utils
 
         Public Property ImageStream As ImageCollectionStreamer
         Public ReadOnly Property Images As New List(Of Image)
+    End Class
+
+    ''' <summary>A list that the designer code fills with AddRange.</summary>
+    Public Class ItemList(Of T)
+        Inherits ObservableCollection(Of T)
+
+        Public Sub AddRange(items As IEnumerable(Of T))
+            For Each value In items
+                Add(value)
+            Next
+        End Sub
+    End Class
+
+    ''' <summary>A component that the designer code initialises; there is nothing to do then.</summary>
+    Public Class InitializedComponent
+        Inherits Component
+        Implements ISupportInitialize
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub

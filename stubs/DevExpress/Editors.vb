@@ -107,16 +107,6 @@ Namespace DevExpress.XtraEditors.Controls
         End Property
     End Class
 
-    Public Class EditorButtonCollection
-        Inherits ObservableCollection(Of EditorButton)
-
-        Public Sub AddRange(buttons As EditorButton())
-            For Each b In buttons
-                Add(b)
-            Next
-        End Sub
-    End Class
-
     Public Class ButtonPressedEventArgs
         Inherits EventArgs
 
@@ -262,7 +252,7 @@ Namespace DevExpress.XtraEditors.Repository
         End Sub
 
         Public ReadOnly Property Mask As New Mask.MaskProperties
-        Public ReadOnly Property Buttons As New EditorButtonCollection
+        Public ReadOnly Property Buttons As New ItemList(Of EditorButton)
         Public Property TextEditStyle As TextEditStyles
 
         Public Property PasswordChar As Char
@@ -294,7 +284,7 @@ Namespace DevExpress.XtraEditors.Repository
         End Sub
 
         Public ReadOnly Property Items As ComboBoxItemCollection
-        Public ReadOnly Property Buttons As New EditorButtonCollection
+        Public ReadOnly Property Buttons As New ItemList(Of EditorButton)
 
         Public Property Sorted As Boolean
             Get
@@ -328,19 +318,9 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemImageComboBox
         Inherits RepositoryItem
 
-        Public ReadOnly Property Buttons As New EditorButtonCollection
-        Public ReadOnly Property Items As New ImageComboBoxItemCollection
+        Public ReadOnly Property Buttons As New ItemList(Of EditorButton)
+        Public ReadOnly Property Items As New ItemList(Of ImageComboBoxItem)
         Public Property SmallImages As Object
-    End Class
-
-    Public Class ImageComboBoxItemCollection
-        Inherits Collection(Of ImageComboBoxItem)
-
-        Public Sub AddRange(items As ImageComboBoxItem())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
     End Class
 
     Public Class RepositoryItemCheckEdit
@@ -404,17 +384,7 @@ Namespace DevExpress.XtraEditors.Repository
             container.Add(Me)
         End Sub
 
-        Public ReadOnly Property Items As New RepositoryItemCollection
-    End Class
-
-    Public Class RepositoryItemCollection
-        Inherits Collection(Of RepositoryItem)
-
-        Public Sub AddRange(items As RepositoryItem())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
+        Public ReadOnly Property Items As New ItemList(Of RepositoryItem)
     End Class
 End Namespace
 
@@ -752,7 +722,7 @@ Namespace DevExpress.XtraEditors
     Public Class RepositoryItemLookUpEdit
         Inherits RepositoryItem
 
-        Public ReadOnly Property Buttons As New EditorButtonCollection
+        Public ReadOnly Property Buttons As New ItemList(Of EditorButton)
         Public ReadOnly Property Columns As New List(Of LookUpColumnInfo)
     End Class
 

@@ -10,17 +10,7 @@ Namespace DevExpress.XtraGrid
     End Class
 
     Public Class GridLevelTree
-        Public ReadOnly Property Nodes As New GridLevelNodeCollection
-    End Class
-
-    Public Class GridLevelNodeCollection
-        Inherits Collection(Of GridLevelNode)
-
-        Public Sub AddRange(nodes As GridLevelNode())
-            For Each n In nodes
-                Add(n)
-            Next
-        End Sub
+        Public ReadOnly Property Nodes As New ItemList(Of GridLevelNode)
     End Class
 
     Public Class GridSummaryItem
@@ -48,16 +38,6 @@ Namespace DevExpress.XtraGrid
         Public Property ToolTipTitle As String = ""
     End Class
 
-    Public Class ViewCollection
-        Inherits Collection(Of Views.Base.BaseView)
-
-        Public Sub AddRange(views As Views.Base.BaseView())
-            For Each v In views
-                Add(v)
-            Next
-        End Sub
-    End Class
-
     Public Class GridControl
         Inherits Panel
         Implements ISupportInitialize
@@ -71,8 +51,8 @@ Namespace DevExpress.XtraGrid
 
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public ReadOnly Property LevelTree As New GridLevelTree
-        Public ReadOnly Property ViewCollection As New ViewCollection
-        Public ReadOnly Property Views As ViewCollection
+        Public ReadOnly Property ViewCollection As New ItemList(Of Views.Base.BaseView)
+        Public ReadOnly Property Views As ItemList(Of Views.Base.BaseView)
             Get
                 Return ViewCollection
             End Get
@@ -126,7 +106,7 @@ Namespace DevExpress.XtraGrid.Columns
         Friend ReadOnly GridColumn As New DataGridViewTextBoxColumn
 
         Public Property Name As String
-        Public ReadOnly Property Summary As New GridSummaryItemCollection
+        Public ReadOnly Property Summary As New ItemList(Of GridSummaryItem)
         Public ReadOnly Property DisplayFormat As New FormatInfo
         Public Property ColumnEdit As Object
         Public Property ToolTip As String = ""
@@ -179,18 +159,8 @@ Namespace DevExpress.XtraGrid.Columns
         End Property
     End Class
 
-    Public Class GridSummaryItemCollection
-        Inherits Collection(Of GridSummaryItem)
-
-        Public Sub AddRange(items As GridSummaryItem())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
-    End Class
-
     Public Class GridColumnCollection
-        Inherits Collection(Of GridColumn)
+        Inherits ItemList(Of GridColumn)
         Private ReadOnly _view As Views.Grid.GridView
 
         Friend Sub New(view As Views.Grid.GridView)
@@ -203,12 +173,6 @@ Namespace DevExpress.XtraGrid.Columns
             End Get
         End Property
 
-        Public Sub AddRange(columns As GridColumn())
-            For Each c In columns
-                Add(c)
-            Next
-        End Sub
-
         Protected Overrides Sub InsertItem(index As Integer, item As GridColumn)
             MyBase.InsertItem(index, item)
             item.View = _view
@@ -219,16 +183,9 @@ End Namespace
 
 Namespace DevExpress.XtraGrid.Views.Base
     Public Class BaseView
-        Inherits Component
-        Implements ISupportInitialize
+        Inherits InitializedComponent
 
         Public Property Name As String
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 End Namespace
 

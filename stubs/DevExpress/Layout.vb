@@ -22,8 +22,7 @@ Namespace DevExpress.XtraLayout
     End Enum
 
     Public MustInherit Class BaseLayoutItem
-        Inherits Component
-        Implements ISupportInitialize
+        Inherits InitializedComponent
 
         Public Property Name As String
         Public Property Text As String = ""
@@ -33,12 +32,6 @@ Namespace DevExpress.XtraLayout
         Public Property TextSize As Size
         Public Property TextVisible As Boolean = True
         Public Property AllowHotTrack As Boolean
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 
     Public Class LayoutControlItem
@@ -57,23 +50,13 @@ Namespace DevExpress.XtraLayout
         Inherits BaseLayoutItem
     End Class
 
-    Public Class LayoutItems
-        Inherits Collection(Of BaseLayoutItem)
-
-        Public Sub AddRange(items As BaseLayoutItem())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
-    End Class
-
     Public Class LayoutControlGroup
         Inherits BaseLayoutItem
         Private _expanded As Boolean = True
         Private _visibility As Utils.LayoutVisibility
 
         Friend Owner As LayoutControl
-        Public ReadOnly Property Items As New LayoutItems
+        Public ReadOnly Property Items As New ItemList(Of BaseLayoutItem)
         Public ReadOnly Property AppearanceGroup As New AppearanceObject
         Public Property ExpandButtonVisible As Boolean
         Public Property ExpandOnDoubleClick As Boolean

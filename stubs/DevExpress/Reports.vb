@@ -6,6 +6,7 @@
 Imports System.ComponentModel
 Imports System.Drawing.Printing
 Imports System.Globalization
+Imports DevExpress.Utils
 Imports DevExpress.XtraPrinting
 
 Namespace DevExpress.XtraPrinting
@@ -203,28 +204,8 @@ Namespace DevExpress.XtraReports.UI
         Public Property UsePadding As Boolean = True
     End Class
 
-    Public Class XRControlCollection
-        Inherits Collection(Of XRControl)
-
-        Public Sub AddRange(controls As XRControl())
-            For Each c In controls
-                Add(c)
-            Next
-        End Sub
-    End Class
-
-    Public Class XRBindingCollection
-        Inherits Collection(Of XRBinding)
-
-        Public Sub AddRange(bindings As XRBinding())
-            For Each b In bindings
-                Add(b)
-            Next
-        End Sub
-    End Class
-
     Public Class XRControl
-        Inherits Component
+        Inherits InitializedComponent
 
         Public Event BeforePrint As PrintEventHandler
         Public Event SummaryCalculated As TextFormatEventHandler
@@ -241,8 +222,8 @@ Namespace DevExpress.XtraReports.UI
         Public Property Dpi As Single
         Public Property Summary As XRSummary
         Public ReadOnly Property StylePriority As New StylePriority
-        Public ReadOnly Property DataBindings As New XRBindingCollection
-        Public ReadOnly Property Controls As New XRControlCollection
+        Public ReadOnly Property DataBindings As New ItemList(Of XRBinding)
+        Public ReadOnly Property Controls As New ItemList(Of XRControl)
 
         Friend Sub OnBeforePrint()
             RaiseEvent BeforePrint(Me, New PrintEventArgs())
@@ -264,7 +245,7 @@ Namespace DevExpress.XtraReports.UI
     Public Class XRTableRow
         Inherits XRControl
 
-        Public ReadOnly Property Cells As XRControlCollection
+        Public ReadOnly Property Cells As ItemList(Of XRControl)
             Get
                 Return Controls
             End Get
@@ -273,19 +254,12 @@ Namespace DevExpress.XtraReports.UI
 
     Public Class XRTable
         Inherits XRControl
-        Implements ISupportInitialize
 
-        Public ReadOnly Property Rows As XRControlCollection
+        Public ReadOnly Property Rows As ItemList(Of XRControl)
             Get
                 Return Controls
             End Get
         End Property
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 
     Public Class XRPageInfo
@@ -357,44 +331,13 @@ Namespace DevExpress.XtraReports.UI
         Public Property DataSource As Object
     End Class
 
-    Public Class BandCollection
-        Inherits Collection(Of Band)
-
-        Public Sub AddRange(bands As Band())
-            For Each b In bands
-                Add(b)
-            Next
-        End Sub
-    End Class
-
-    Public Class CalculatedFieldCollection
-        Inherits Collection(Of CalculatedField)
-
-        Public Sub AddRange(fields As CalculatedField())
-            For Each f In fields
-                Add(f)
-            Next
-        End Sub
-    End Class
-
-    Public Class FormattingRuleCollection
-        Inherits Collection(Of FormattingRule)
-
-        Public Sub AddRange(rules As FormattingRule())
-            For Each r In rules
-                Add(r)
-            Next
-        End Sub
-    End Class
-
     Public Class XtraReport
         Inherits Band
-        Implements ISupportInitialize
         Private _rows As DataTable
 
-        Public ReadOnly Property Bands As New BandCollection
-        Public ReadOnly Property CalculatedFields As New CalculatedFieldCollection
-        Public ReadOnly Property FormattingRuleSheet As New FormattingRuleCollection
+        Public ReadOnly Property Bands As New ItemList(Of Band)
+        Public ReadOnly Property CalculatedFields As New ItemList(Of CalculatedField)
+        Public ReadOnly Property FormattingRuleSheet As New ItemList(Of FormattingRule)
         Public Property DataSource As Object
         Public Property DataMember As String
         Public Property Margins As Margins
@@ -466,12 +409,6 @@ Namespace DevExpress.XtraReports.UI
             scroller.Controls.Add(New PictureBox With {.Image = page, .Size = page.Size, .Location = New Point(10, 10)})
             preview.Controls.Add(scroller)
             preview.Show()
-        End Sub
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 

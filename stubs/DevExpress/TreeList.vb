@@ -64,19 +64,13 @@ Namespace DevExpress.XtraTreeList.Columns
     End Class
 
     Public Class TreeListColumnCollection
-        Inherits Collection(Of TreeListColumn)
+        Inherits ItemList(Of TreeListColumn)
 
         Default Public Overloads ReadOnly Property Item(fieldName As String) As TreeListColumn
             Get
                 Return Me.First(Function(c) c.FieldName = fieldName)
             End Get
         End Property
-
-        Public Sub AddRange(columns As TreeListColumn())
-            For Each c In columns
-                Add(c)
-            Next
-        End Sub
     End Class
 End Namespace
 
