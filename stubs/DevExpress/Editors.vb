@@ -670,7 +670,7 @@ Namespace DevExpress.XtraEditors
     ''' </summary>
     Public Class ButtonEdit
         Inherits TextEdit
-        Private ReadOnly _button As New Button With {.Dock = DockStyle.Right, .Width = 22, .TabStop = False, .FlatStyle = FlatStyle.Flat}
+        Private ReadOnly _button As New GlyphButton With {.Dock = DockStyle.Right, .Width = 22, .TabStop = False, .BackColor = SystemColors.Control}
         Private _shown As EditorButton
 
         Public Event ButtonClick As ButtonPressedEventHandler
@@ -687,6 +687,16 @@ Namespace DevExpress.XtraEditors
             If _shown IsNot Nothing Then AddHandler _shown.KindChanged, AddressOf KindChanged
             KindChanged(Me, EventArgs.Empty)
         End Sub
+
+        ''' <summary>A button small enough to sit in the text box, which still shows its text.</summary>
+        Private Class GlyphButton
+            Inherits Button
+
+            Protected Overrides Sub OnPaint(e As PaintEventArgs)
+                MyBase.OnPaint(e)
+                TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, ForeColor, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
+            End Sub
+        End Class
 
         Private Sub KindChanged(sender As Object, e As EventArgs)
             _button.Visible = _shown IsNot Nothing
