@@ -597,7 +597,6 @@ Namespace DevExpress.XtraEditors
 
     Public Class CheckEdit
         Inherits CheckBox
-        Implements ISupportInitialize
 
         Public Sub New()
             Properties = New RepositoryItemCheckEdit(Me)
@@ -620,12 +619,6 @@ Namespace DevExpress.XtraEditors
 
         Protected Overrides Sub OnCheckedChanged(e As EventArgs)
             If Not Properties.IsLoading Then MyBase.OnCheckedChanged(e)
-        End Sub
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 
