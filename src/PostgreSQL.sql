@@ -2,13 +2,13 @@
 -- machine, named machine_sensor) and their readings.
 CREATE SCHEMA IF NOT EXISTS ixnebex;
 
-CREATE TABLE ixnebex.r_urzadzenia (
+CREATE TABLE IF NOT EXISTS ixnebex.r_urzadzenia (
     urzadzenia_id serial PRIMARY KEY,
     urzadzenie_ip text NOT NULL,
     nr_czujnika integer NOT NULL
 );
 
-CREATE TABLE ixnebex.r_pomiary (
+CREATE TABLE IF NOT EXISTS ixnebex.r_pomiary (
     urzadzenia_id integer NOT NULL REFERENCES ixnebex.r_urzadzenia,
     dataczas_pomiaru timestamp NOT NULL,
     wilgotnosc double precision,
