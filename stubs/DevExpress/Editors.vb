@@ -868,8 +868,8 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
-        Protected Overrides Sub OnValueChanged(e As EventArgs)
-            MyBase.OnValueChanged(e)
+        ' Mono's TrackBar raises ValueChanged without calling OnValueChanged.
+        Private Sub RaiseEditValueChanged(sender As Object, e As EventArgs) Handles MyBase.ValueChanged
             If Not Properties.IsLoading Then RaiseEvent EditValueChanged(Me, e)
         End Sub
     End Class
