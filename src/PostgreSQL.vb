@@ -43,7 +43,6 @@ Public Class PostgreSQL
                 If id > 0 Then czujnikiID.Add(nr_czujnika, id)
             End If
         Next
-        ' Qualified: the parameter czujniki would otherwise take the name, case aside.
         PostgreSQL.Czujniki = czujnikiID
         _CanInsert = czujnikiID.Count > 0
         Return PostgreSQL.Czujniki.Count

@@ -1,6 +1,5 @@
 ''' <summary>
-''' The program's title and version, shown while it starts and from the About menu item; a click
-''' closes it.
+''' The program's title and version, shown while it starts and from the About menu item.
 ''' </summary>
 Public Class SplashScreen1
     Inherits Form
@@ -19,7 +18,5 @@ Public Class SplashScreen1
                                        .ForeColor = Color.Khaki, .Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter}
         Controls.Add(version)
         Controls.Add(title)
-        AddHandler title.Click, Sub() Close()
-        AddHandler version.Click, Sub() Close()
     End Sub
 End Class

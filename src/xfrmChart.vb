@@ -9,7 +9,6 @@ Imports IXNEBEX.ThermoHigroBarometers
 ''' </summary>
 Public Class xfrmChart
     Inherits DevExpress.XtraEditors.XtraForm
-    Private Const MaxPoints As Integer = 1800
     Friend ReadOnly Chart1 As New Chart With {.Dock = DockStyle.Fill, .BackColor = Color.WhiteSmoke}
 
     Public Sub New()
@@ -51,7 +50,6 @@ Public Class xfrmChart
             {"Pressure", limits.Pressure}, {"Humidity", limits.Humidity}, {"Air", limits.AirThemperature}, {"Water", limits.WaterThemperature}}
         For Each seria As Series In Chart1.Series
             seria.Points.AddXY(Now, values(seria.Name))
-            If seria.Points.Count > MaxPoints Then seria.Points.RemoveAt(0)
             MyChart.SetAreaScale(Chart1, seria, Now, areaLimits(seria.Name))
         Next
         Chart1.Invalidate()

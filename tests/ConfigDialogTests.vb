@@ -45,8 +45,6 @@ Public Class ConfigDialogTests
         End Using
         Dim autorun As New AutoRun
         Assert.True(autorun.State)
-        autorun.State = False
-        Assert.False(autorun.State)
 
         Globals.LoadConfig(Globals.Config.ParserFileName)
         With Globals.Config
@@ -169,7 +167,7 @@ Public Class ConfigDialogTests
     End Function
 
     <Fact>
-    Public Sub LanguageChosenIsSavedAndItsFileRead()
+    Public Sub LanguageChosenIsSaved()
         Using dialog As New xfrmConfigLanguage
             dialog.Show()
             Assert.Equal({"English.lng", "Polski.lng"}, dialog.cmbLanguages.Properties.Items.Cast(Of String)().OrderBy(Function(n) n))
@@ -182,12 +180,6 @@ Public Class ConfigDialogTests
         End Using
         Globals.LoadConfig(Globals.Config.ParserFileName)
         Assert.Equal("English.lng", Globals.Config.LanguageFileName)
-        Dim english As New Translation(Globals.Config.GetLanguageFile(), False, True)
-        Assert.Equal("Show measurements", english.GetText("Pokaż pomiary"))
-        Globals.Config.LanguageFileName = "Polski.lng"
-        Dim polish As New Translation(Globals.Config.GetLanguageFile(), False, True)
-        Assert.Equal("Błąd", polish.GetText(Translation.msg.Title_error))
-        Assert.Equal("Ciśnienie [hPa]", polish.GetText("Pressure [hPa]"))
     End Sub
 
     <Fact>

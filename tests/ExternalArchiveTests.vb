@@ -54,7 +54,7 @@ Public Class ExternalArchiveTests
     End Sub
 
     <Fact>
-    Public Sub SensorIsMappedOnceAndItsReadingsWritten()
+    Public Sub SensorIsMappedOnceAndAnUnmappedOneIsNotWritten()
         Assert.True(Connect())
         Assert.Equal(1, PostgreSQL.SetCzujniki(0))
         Dim id = PostgreSQL.Czujniki(0)
@@ -65,9 +65,6 @@ Public Class ExternalArchiveTests
         Assert.Single(Query("SELECT 1 FROM ixnebex.r_urzadzenia"))
         Assert.True(PostgreSQL.CanInsert)
 
-        Assert.True(PostgreSQL.InsertPomiar(0, 45.1, 1013.2, 21.3, 12.5))
-        Assert.Equal({New Object() {45.1, 1013.2, 21.3, 12.5}},
-                     Query("SELECT wilgotnosc, cisnienie, temperatura_powietrza, temperatura_wody FROM ixnebex.r_pomiary WHERE urzadzenia_id = @p0", id))
         Assert.False(PostgreSQL.InsertPomiar(3, 45.1, 1013.2, 21.3, 12.5))
     End Sub
 

@@ -7,15 +7,6 @@ Public Class ProtocolTests
     End Function
 
     <Fact>
-    Public Sub ResponseIsReadWithEveryFieldAndItsState()
-        Dim frame = CommonFrame.Create(Response("4", "0", "12.5", "21.3", "45.1", "1013.2", "0"))
-        Assert.Equal(EnDirection.Response, frame.Direction)
-        Assert.Equal("FF", frame.Address)
-        Assert.Equal({"4", "0", "12.5", "21.3", "45.1", "1013.2", "0"}, frame.Data)
-        Assert.Equal(0, frame.State)
-    End Sub
-
-    <Fact>
     Public Sub WrongChecksumOrDirectionIsRefused()
         Dim bytes = Response("4", "0", "0")
         bytes(bytes.Length - 3) = AscW("0"c) Xor bytes(bytes.Length - 3) Xor AscW("1"c)

@@ -74,10 +74,10 @@ Public Class ThermoHigroBarometerRendatro
                         ' The field order in a direct "4";"0" frame is water temperature, air
                         ' temperature, humidity, pressure. InvariantInfo makes the dot the decimal
                         ' separator whatever the system locale is.
-                        Twoda = Double.Parse(frame.Data(2), CultureInfo.InvariantCulture)
-                        Tpow = Double.Parse(frame.Data(3), CultureInfo.InvariantCulture)
-                        wilg = Double.Parse(frame.Data(4), CultureInfo.InvariantCulture)
-                        cisn = Double.Parse(frame.Data(5), CultureInfo.InvariantCulture)
+                        Twoda = Double.Parse(frame.Data(2), NumberFormatInfo.InvariantInfo)
+                        Tpow = Double.Parse(frame.Data(3), NumberFormatInfo.InvariantInfo)
+                        wilg = Double.Parse(frame.Data(4), NumberFormatInfo.InvariantInfo)
+                        cisn = Double.Parse(frame.Data(5), NumberFormatInfo.InvariantInfo)
 
                         Try
                             ' FormatIxnebexData takes humidity, pressure, air temperature, water
@@ -187,10 +187,10 @@ Public Class ThermoHigroBarometerRendatro
                             End If
 
                             Dim nrChannel As Integer = Integer.Parse(frame.Data(2))
-                            Dim valTemp As Double = Double.Parse(frame.Data(3), CultureInfo.InvariantCulture)
-                            Dim valair As Double = Double.Parse(frame.Data(4), CultureInfo.InvariantCulture)
-                            Dim valHum As Double = Double.Parse(frame.Data(5), CultureInfo.InvariantCulture)
-                            Dim valpow As Double = Double.Parse(frame.Data(6), CultureInfo.InvariantCulture)
+                            Dim valTemp As Double = Double.Parse(frame.Data(3), NumberFormatInfo.InvariantInfo)
+                            Dim valair As Double = Double.Parse(frame.Data(4), NumberFormatInfo.InvariantInfo)
+                            Dim valHum As Double = Double.Parse(frame.Data(5), NumberFormatInfo.InvariantInfo)
+                            Dim valpow As Double = Double.Parse(frame.Data(6), NumberFormatInfo.InvariantInfo)
 
                             ' This send is not wrapped. If it throws, the outer handler catches
                             ' it, nothing is published, and the method returns True.

@@ -10,81 +10,40 @@ Imports System.IO
 
 Namespace System.Windows.Forms.DataVisualization.Charting
     Public Enum IntervalAutoMode
-        FixedCount
         VariableCount
     End Enum
 
     <Flags>
     Public Enum LabelAutoFitStyles
-        None = 0
         IncreaseFont = 1
         DecreaseFont = 2
         StaggeredLabels = 4
-        LabelsAngleStep30 = 8
-        LabelsAngleStep45 = 16
-        LabelsAngleStep90 = 32
         WordWrap = 64
     End Enum
 
     Public Enum DateTimeIntervalType
         Auto
-        Number
-        Years
-        Months
-        Weeks
-        Days
-        Hours
-        Minutes
         Seconds
-        Milliseconds
-        NotSet
     End Enum
 
     Public Enum GradientStyle
-        None
-        LeftRight
         TopBottom
-        Center
-        DiagonalLeft
-        DiagonalRight
-        HorizontalCenter
-        VerticalCenter
     End Enum
 
     Public Enum ChartDashStyle
-        NotSet
-        Dash
-        DashDot
-        DashDotDot
-        Dot
         Solid
     End Enum
 
     Public Enum AxisEnabled
-        Auto
         [True]
-        [False]
     End Enum
 
     Public Enum SeriesChartType
-        Point
-        FastPoint
-        Line
         FastLine
     End Enum
 
     Public Enum ChartValueType
-        Auto
-        [Double]
-        [Single]
-        Int32
-        Int64
-        UInt32
-        UInt64
-        [String]
         [DateTime]
-        [Date]
-        Time
     End Enum
 
     Public Class ElementPosition

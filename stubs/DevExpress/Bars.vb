@@ -5,10 +5,7 @@ Imports DevExpress.Utils
 
 Namespace DevExpress.XtraBars
     Public Enum BarButtonStyle
-        [Default]
-        Check
         DropDown
-        CheckDropDown
     End Enum
 
     Public Class ItemClickEventArgs

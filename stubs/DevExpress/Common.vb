@@ -4,32 +4,21 @@ Imports System.ComponentModel
 
 Namespace DevExpress.Utils
     Public Enum HorzAlignment
-        [Default]
         Near
         Center
         Far
     End Enum
 
     Public Enum VertAlignment
-        [Default]
-        Top
         Center
-        Bottom
     End Enum
 
     Public Enum FormatType
-        None
-        Numeric
         DateTime
-        [Custom]
     End Enum
 
     Public Enum Locations
-        [Default]
-        Top
         Bottom
-        Left
-        Right
     End Enum
 
     Public Class TextOptions
@@ -124,7 +113,6 @@ Namespace DevExpress.Utils
         End Sub
 
         Public Property ImageStream As ImageCollectionStreamer
-        Public ReadOnly Property Images As New List(Of Image)
     End Class
 
     ''' <summary>A list that the designer code fills with AddRange.</summary>
@@ -154,9 +142,7 @@ End Namespace
 Namespace DevExpress.LookAndFeel
     Public Enum LookAndFeelStyle
         Flat
-        UltraFlat
         Style3D
-        Office2003
         Skin
     End Enum
 
@@ -201,11 +187,7 @@ End Namespace
 
 Namespace DevExpress.Data
     Public Enum SummaryItemType
-        Sum
-        Min
-        Max
         Count
         Average
-        None
     End Enum
 End Namespace

@@ -9,36 +9,14 @@ Imports DevExpress.XtraEditors.Repository
 
 Namespace DevExpress.XtraEditors.Controls
     Public Enum BorderStyles
-        [Default]
         NoBorder
-        Simple
-        Flat
-        HotFlat
-        UltraFlat
-        Style3D
-        Office2003
     End Enum
 
     Public Enum ButtonPredefines
-        Glyph
-        Close
         Right
         Left
-        Up
-        Down
-        OK
-        Plus
-        Minus
-        Redo
-        Undo
         Combo
-        SpinUp
-        SpinDown
-        SpinLeft
-        SpinRight
-        Ellipsis
         Delete
-        DropDown
     End Enum
 
     Public Enum TextEditStyles
@@ -89,9 +67,6 @@ Namespace DevExpress.XtraEditors.Controls
         Public Property Caption As String = ""
         Public Property ToolTip As String = ""
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(kind As ButtonPredefines)
             _kind = kind
         End Sub
@@ -121,14 +96,7 @@ Namespace DevExpress.XtraEditors.Controls
 
     Public Class ImageComboBoxItem
         Public Sub New(description As String, value As Object, imageIndex As Integer)
-            Me.Description = description
-            Me.Value = value
-            Me.ImageIndex = imageIndex
         End Sub
-
-        Public Property Description As String
-        Public Property Value As Object
-        Public Property ImageIndex As Integer
     End Class
 
     Public Class LookUpColumnInfo
@@ -137,7 +105,7 @@ Namespace DevExpress.XtraEditors.Controls
 
     ''' <summary>The items of a ComboBoxEdit: they are its ComboBox's own items.</summary>
     Public Class ComboBoxItemCollection
-        Implements ICollection
+        Implements IEnumerable
         Private ReadOnly _items As ComboBox.ObjectCollection
 
         Public Sub New(items As ComboBox.ObjectCollection)
@@ -164,27 +132,11 @@ Namespace DevExpress.XtraEditors.Controls
             End Get
         End Property
 
-        Public ReadOnly Property Count As Integer Implements ICollection.Count
+        Public ReadOnly Property Count As Integer
             Get
                 Return _items.Count
             End Get
         End Property
-
-        Public ReadOnly Property SyncRoot As Object Implements ICollection.SyncRoot
-            Get
-                Return Me
-            End Get
-        End Property
-
-        Public ReadOnly Property IsSynchronized As Boolean Implements ICollection.IsSynchronized
-            Get
-                Return False
-            End Get
-        End Property
-
-        Public Sub CopyTo(array As Array, index As Integer) Implements ICollection.CopyTo
-            CType(_items, ICollection).CopyTo(array, index)
-        End Sub
 
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return _items.GetEnumerator()
@@ -194,14 +146,7 @@ End Namespace
 
 Namespace DevExpress.XtraEditors.Mask
     Public Enum MaskType
-        None
-        DateTime
-        DateTimeAdvancingCaret
         Numeric
-        RegEx
-        Regular
-        Simple
-        Custom
     End Enum
 
     Public Class MaskProperties
@@ -390,39 +335,16 @@ End Namespace
 
 Namespace DevExpress.XtraEditors
     Public Enum ImageLocation
-        [Default]
-        TopCenter
-        TopLeft
-        TopRight
         MiddleCenter
         MiddleLeft
-        MiddleRight
-        BottomCenter
-        BottomLeft
-        BottomRight
     End Enum
 
     Public Enum ImageAlignToText
-        None
         LeftTop
-        LeftCenter
-        LeftBottom
-        RightTop
-        RightCenter
-        RightBottom
-        TopLeft
-        TopCenter
-        TopRight
-        BottomLeft
-        BottomCenter
-        BottomRight
     End Enum
 
     Public Enum LabelAutoSizeMode
-        [Default]
         None
-        Horizontal
-        Vertical
     End Enum
 
     Public Class XtraForm
@@ -698,7 +620,6 @@ Namespace DevExpress.XtraEditors
                 Case ButtonPredefines.Left : _button.Text = "<"
                 Case ButtonPredefines.Right : _button.Text = ">"
                 Case ButtonPredefines.Delete : _button.Text = "X"
-                Case ButtonPredefines.Ellipsis : _button.Text = "..."
                 Case Else : _button.Text = _shown.Caption
             End Select
         End Sub

@@ -15,14 +15,7 @@ Namespace DevExpress.XtraGrid
 
     Public Class GridSummaryItem
         Public Sub New(summaryType As Data.SummaryItemType, fieldName As String, displayFormat As String)
-            Me.SummaryType = summaryType
-            Me.FieldName = fieldName
-            Me.DisplayFormat = displayFormat
         End Sub
-
-        Public Property SummaryType As Data.SummaryItemType
-        Public Property FieldName As String
-        Public Property DisplayFormat As String
     End Class
 
     Public Class GridColumnSummaryItem
@@ -191,10 +184,7 @@ End Namespace
 
 Namespace DevExpress.XtraGrid.Views.Grid
     Public Enum DrawFocusRectStyle
-        [Default]
-        CellFocus
         RowFocus
-        None
     End Enum
 
     Public Class GridOptionsBehavior

@@ -8,17 +8,12 @@ Namespace DevExpress.XtraLayout.Utils
     Public Enum LayoutVisibility
         Always
         Never
-        OnlyInCustomization
-        OnlyInRuntime
     End Enum
 End Namespace
 
 Namespace DevExpress.XtraLayout
     Public Enum TextAlignModeItem
-        UseParentOptions
         UseParentSetting
-        AutoSize
-        CustomSize
     End Enum
 
     Public MustInherit Class BaseLayoutItem

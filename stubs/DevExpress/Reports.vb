@@ -12,41 +12,28 @@ Imports DevExpress.XtraPrinting
 Namespace DevExpress.XtraPrinting
     <Flags>
     Public Enum BorderSide
-        None = 0
         Left = 1
         Top = 2
         Right = 4
         Bottom = 8
-        All = 15
     End Enum
 
     Public Enum TextAlignment
         TopLeft
         TopCenter
         TopRight
-        MiddleLeft
         MiddleCenter
         MiddleRight
-        BottomLeft
         BottomCenter
         BottomRight
     End Enum
 
     Public Enum PageInfo
-        None
-        Number
         NumberOfTotal
-        RomanLowNumber
-        RomanHiNumber
         DateTime
-        UserName
     End Enum
 
     Public Enum ImageSizeMode
-        Normal
-        StretchImage
-        AutoSize
-        CenterImage
         ZoomImage
     End Enum
 
@@ -68,8 +55,6 @@ End Namespace
 Namespace DevExpress.XtraPrinting.Localization
     Public Enum PreviewStringId
         PreviewForm_Caption
-        TB_TTip_Print
-        TB_TTip_Close
     End Enum
 
     Public Class PreviewLocalizer
@@ -82,28 +67,20 @@ Namespace DevExpress.XtraPrinting.Localization
         End Property
 
         Public Overridable Function GetLocalizedString(id As PreviewStringId) As String
-            Select Case id
-                Case PreviewStringId.PreviewForm_Caption : Return "Preview"
-                Case PreviewStringId.TB_TTip_Print : Return "Print"
-            End Select
-            Return "Close"
+            Return "Preview"
         End Function
     End Class
 End Namespace
 
 Namespace DevExpress.XtraReports
     Public Enum ScriptLanguage
-        CSharp
         VisualBasic
-        JScript
     End Enum
 End Namespace
 
 Namespace DevExpress.XtraReports.Localization
     Public Enum ReportStringId
-        Msg_CreatingDocument
         Msg_NoDataSource
-        UD_ReportDesigner
     End Enum
 
     Public Class ReportLocalizer
@@ -116,11 +93,7 @@ Namespace DevExpress.XtraReports.Localization
         End Property
 
         Public Overridable Function GetLocalizedString(id As ReportStringId) As String
-            Select Case id
-                Case ReportStringId.Msg_CreatingDocument : Return "Creating the document..."
-                Case ReportStringId.Msg_NoDataSource : Return "No data source"
-            End Select
-            Return "Report Designer"
+            Return "No data source"
         End Function
     End Class
 End Namespace
@@ -136,25 +109,15 @@ Namespace DevExpress.XtraReports.UI
 
     Public Enum SummaryRunning
         None
-        Group
-        Page
         Report
     End Enum
 
     Public Enum FieldType
-        None
-        [String]
-        [DateTime]
         [Int32]
-        [Double]
-        [Boolean]
     End Enum
 
     Public Enum PrintOnPages
-        AllPages
-        NotWithReportHeader
         NotWithReportFooter
-        NotWithReportHeaderAndFooter
     End Enum
 
     Public Class TextFormatEventArgs
@@ -201,7 +164,6 @@ Namespace DevExpress.XtraReports.UI
         Public Property UseTextAlignment As Boolean = True
         Public Property UseBorders As Boolean = True
         Public Property UseBorderWidth As Boolean = True
-        Public Property UsePadding As Boolean = True
     End Class
 
     Public Class XRControl
@@ -219,7 +181,6 @@ Namespace DevExpress.XtraReports.UI
         Public Property Borders As BorderSide
         Public Property BorderWidth As Integer
         Public Property Weight As Double = 1
-        Public Property Dpi As Single
         Public Property Summary As XRSummary
         Public ReadOnly Property StylePriority As New StylePriority
         Public ReadOnly Property DataBindings As New ItemList(Of XRBinding)

@@ -7,13 +7,8 @@ Imports DevExpress.XtraTreeList.Nodes
 
 Namespace DevExpress.XtraTreeList.Data
     Public Enum UnboundColumnType
-        Bound
         [Integer]
-        [Decimal]
-        [DateTime]
         [String]
-        [Boolean]
-        [Object]
     End Enum
 End Namespace
 
@@ -26,8 +21,6 @@ Namespace DevExpress.XtraTreeList.Nodes
             _list = list
             Me.Values = values
         End Sub
-
-        Public ReadOnly Property Nodes As New TreeListNodes
 
         ''' <summary>The value in the column with this field name.</summary>
         Default Public Property Item(fieldName As String) As Object
@@ -129,10 +122,10 @@ Namespace DevExpress.XtraTreeList
             If _loading = 0 Then ShowNodes()
         End Sub
 
-        ''' <summary>Adds a node under the root node at parentIndex, or at the root for -1.</summary>
+        ''' <summary>Adds a node at the root, whatever parentIndex is.</summary>
         Public Function AppendNode(nodeData As Object, parentIndex As Integer) As TreeListNode
             Dim node As New TreeListNode(Me, CType(nodeData, Object()))
-            If parentIndex < 0 Then Nodes.Add(node) Else Nodes(parentIndex).Nodes.Add(node)
+            Nodes.Add(node)
             If _loading = 0 Then ShowNodes()
             Return node
         End Function
@@ -175,9 +168,6 @@ Namespace DevExpress.XtraTreeList
             Dim index = _grid.Rows.Add()
             For Each shownColumn As DataGridViewColumn In _grid.Columns
                 _grid.Rows(index).Cells(shownColumn.Index).Value = node(CType(shownColumn.Tag, TreeListColumn).FieldName)
-            Next
-            For Each child In node.Nodes
-                AddRow(child)
             Next
         End Sub
 

@@ -14,7 +14,6 @@ Namespace Global.System.Data.OleDb
     End Enum
 
     Public Class OleDbConnection
-        Implements IDisposable
         Friend ReadOnly Sqlite As SqliteConnection
 
         ''' <summary>Takes the Data Source of the connection string; the path may use backslashes.</summary>
@@ -24,12 +23,6 @@ Namespace Global.System.Data.OleDb
             Sqlite = New SqliteConnection("Data Source=" & file & ";Version=3;FailIfMissing=True")
         End Sub
 
-        Public ReadOnly Property State As ConnectionState
-            Get
-                Return Sqlite.State
-            End Get
-        End Property
-
         Public Sub Open()
             Sqlite.Open()
         End Sub
@@ -37,19 +30,9 @@ Namespace Global.System.Data.OleDb
         Public Sub Close()
             Sqlite.Close()
         End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Sqlite.Dispose()
-        End Sub
     End Class
 
     Public Class OleDbParameter
-        Public Sub New(name As String, type As OleDbType)
-            ParameterName = name
-            OleDbType = type
-        End Sub
-
-        Public Property ParameterName As String
         Public Property OleDbType As OleDbType
         Public Property Value As Object
     End Class
@@ -58,14 +41,13 @@ Namespace Global.System.Data.OleDb
         Inherits Collections.ObjectModel.Collection(Of OleDbParameter)
 
         Public Overloads Function Add(name As String, type As OleDbType) As OleDbParameter
-            Dim parameter As New OleDbParameter(name, type)
+            Dim parameter As New OleDbParameter With {.OleDbType = type}
             Add(parameter)
             Return parameter
         End Function
     End Class
 
     Public Class OleDbCommand
-        Implements IDisposable
 
         Public Sub New(commandText As String, connection As OleDbConnection)
             Me.CommandText = commandText
@@ -90,9 +72,6 @@ Namespace Global.System.Data.OleDb
                 Return command.ExecuteNonQuery()
             End Using
         End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-        End Sub
     End Class
 
     Public Class OleDbDataAdapter
