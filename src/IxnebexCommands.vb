@@ -220,12 +220,12 @@ Public Class IxnebexCommands
     End Function
 
     ''' <summary>
-    ''' Pads to two uppercase digits, so 5 gives "05" and 31 gives "1F". Only 0 to 255 fit in two
-    ''' digits.
+    ''' Pads to two uppercase digits, so 5 gives "05" and 31 gives "1F". Only the low byte is
+    ''' kept, so -1 gives "FF".
     ''' </summary>
     Public Shared Function ToHexAlign2(ByVal value As Integer) As String
         Dim v As Byte = CByte((value And 255))
-        Return Convert.ToString(value, 16).PadLeft(2, "0").ToUpperInvariant()
+        Return Convert.ToString(v, 16).PadLeft(2, "0").ToUpperInvariant()
     End Function
 
 End Class

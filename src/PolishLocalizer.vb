@@ -9,8 +9,8 @@ Public Class PolishLocalizer
     Inherits DevExpress.XtraEditors.Controls.Localizer
 
     ''' <summary>
-    ''' OK and Cancel reuse the message box button texts. Every unmapped id returns an empty string,
-    ''' so those controls show blank text instead of the DevExpress default.
+    ''' OK and Cancel reuse the message box button texts. Every unmapped id gets the base
+    ''' localizer's text.
     ''' </summary>
     Public Overrides Function GetLocalizedString(id As StringId) As String
         Select Case id
@@ -37,7 +37,7 @@ Public Class PolishLocalizer
             Case StringId.Cancel
                 Return Configuration.Globals.Lang.GetText(Translation.msg.MessageBoxCancelButtonText)
             Case Else
-                Return ""
+                Return MyBase.GetLocalizedString(id)
         End Select
     End Function
 End Class

@@ -136,7 +136,7 @@ Public Class PostgreSQL
         If PostgreSQL.Connection Is Nothing Then
             Throw New NullReferenceException("Connection")
         Else
-            PostgreSQL.Connection.Open()
+            OpenConnection()
             Return True
         End If
     End Function

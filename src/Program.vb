@@ -122,6 +122,7 @@ Friend Class Program
 
       regKey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", False)
       s = CStr(regKey.GetValue(Assembly.GetEntryAssembly.ManifestModule.Name, ""))
+      regKey.Close()
 
       If s = Assembly.GetEntryAssembly.Location Then
         Return True
@@ -138,6 +139,7 @@ Friend Class Program
         ' With False, a missing value raises no exception.
         regKey.DeleteValue(Assembly.GetEntryAssembly.ManifestModule.Name, False)
       End If
+      regKey.Close()
     End Set
   End Property
 

@@ -182,8 +182,7 @@ Public Class Translation
 	''' </summary>
 	Public Sub New(ByVal filePath As String, ByVal autoSave As Boolean, ByVal autoAddText As Boolean)
 
-		' The fields are set before Read because Read uses _FilePath, and the defaults it loads
-		' depend on _AutoAddText.
+		' The fields are set before Read because Read uses _FilePath.
 		Me.new()
 
 		_AutoAddText = autoAddText
@@ -393,6 +392,9 @@ Public Class Translation
 	'Gdy nie mamy pliku tlumaczen !!
 	'zeby nie było napisów związanych z ID
 	Protected Sub PredefinedMessages_LoadDefault()
+		' The defaults are added through GetText, whatever AutoAddText says.
+		Dim autoAdd As Boolean = _AutoAddText
+		_AutoAddText = True
 		GetText(msg.Monthly.ToString, "Monthly")
 		GetText(msg.Weekly.ToString, "Weekly")
 		GetText(msg.Daily.ToString, "Daily")
@@ -495,6 +497,7 @@ Public Class Translation
 
 		GetText(msg.Txt_finish_calibration.ToString, "finish calibration")
 		GetText(msg.Title_Closing_callibration.ToString, "Closing calibration process")
+		_AutoAddText = autoAdd
 
 	End Sub
 
@@ -590,8 +593,13 @@ Public Class Translation
 
 		If (collection Is Nothing) Then Exit Sub
 
-		For Each item In collection
+		' The items are walked from a copy, so that a translated plain string can be put back in
+		' the collection; the loop variable alone would lose it.
+		Dim index As Integer = -1
+		For Each item In collection.Cast(Of Object)().ToArray()
+			index += 1
 			TranslateSupportedObject(item)
+			If TypeOf item Is String AndAlso TypeOf collection Is IList Then CType(collection, IList)(index) = item
 		Next
 
 	End Sub
@@ -953,7 +961,7 @@ Public Class Translation
 			Case "TrackBarControl"
 				Translate(TObject(Of DevExpress.XtraEditors.TrackBarControl).ToolTip)
 				Translate(TObject(Of DevExpress.XtraEditors.TrackBarControl).ToolTipTitle)
-				Translate(TObject(Of DevExpress.XtraEditors.TrackBarControl).ToolTip)
+				TranslateSupportedObject(TObject(Of DevExpress.XtraEditors.TrackBarControl).SuperTip)
 
 			Case "PopupMenu"
 			Case "SimpleLabelItem" : Translate(TObject(Of DevExpress.XtraLayout.SimpleLabelItem).Text)

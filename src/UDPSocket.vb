@@ -43,7 +43,7 @@ Public Class UDPSocket
         Try
             Dim data As Byte() = udp.EndReceive(ar, EndPoint)
 
-            If data IsNot Nothing AndAlso data.Length > 0 Then
+            If data IsNot Nothing Then
                 Dim dataStr As String = System.Text.Encoding.ASCII.GetString(data)
 
                 If Not dataStr.EndsWith(vbCrLf) Then
@@ -85,8 +85,9 @@ Public Class UDPSocket
             dataStrBuild += vbCrLf
             data = System.Text.Encoding.ASCII.GetBytes(dataStrBuild)
 
-            Dim client As New UdpClient()
-            client.Send(data, data.Length, e)
+            Using client As New UdpClient()
+                client.Send(data, data.Length, e)
+            End Using
             Debug.Print("Send: {0}", Me.data)
         End SyncLock
     End Sub

@@ -359,6 +359,7 @@ Public Class frmIXNEBEX
             ch.NieRysuj()
             Debug.Print(ex.ToString)
         End Try
+        ch.Dispose()
     End Sub
 
     Private Sub cmdConfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdConfig.Click

@@ -113,6 +113,7 @@ Public Class xfrmArchive
             ' before each run or the limits pass would stop at once.
             DatabaseWriter.przerwijSetCurrentLimits = False
             DatabaseWriter.SetCurrentLimits(Me.MainDS.Measurements)
+            RemoveHandler DatabaseWriter.CurrentLimitDel, AddressOf RaiseCurrentLimit
 
             ' Jeżeli dialog zamknięty - przerywamy
             If Me.IsDisposed Then Exit Sub
@@ -186,9 +187,8 @@ Public Class xfrmArchive
 
         ' Sprawdzamy czy temperatura wody ma być widoczna
         GridViewMeasure.Columns("WaterTemperature").Visible = Globals.Config.PokazTempWody
-        ' The water setting wins over the checkbox, so with water off its status column stays
-        ' hidden even when states are shown.
-        GridViewMeasure.Columns("WaterTempStatus").Visible = Globals.Config.PokazTempWody
+        ' The water status column is shown only when both the states and the water temperature are.
+        GridViewMeasure.Columns("WaterTempStatus").Visible = Globals.Config.PokazTempWody And value
 
         GridViewMeasure.BestFitColumns()
     End Sub

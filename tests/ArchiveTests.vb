@@ -43,7 +43,7 @@ Public Class ArchiveTests
         Dim names As New Dictionary(Of Config.LimitsConfig.WriteSegregation, String) From {
             {Config.LimitsConfig.WriteSegregation.Database, "Measurements"},
             {Config.LimitsConfig.WriteSegregation.perDay, Now.ToString("yyyy-MM-dd", CultureInfo.InvariantCulture)},
-            {Config.LimitsConfig.WriteSegregation.perWeek, Now.Year & ".Week_" & _writer.GetWeekOfYear()},
+            {Config.LimitsConfig.WriteSegregation.perWeek, Now.Year & ".Week_" & ((Now.DayOfYear - 1) \ 7 + 1)},
             {Config.LimitsConfig.WriteSegregation.perMonth, Now.ToString("yyyy-MMMM", CultureInfo.InvariantCulture)}}
         For Each segregation In names
             Globals.Config.LimitsManager.Segregation = segregation.Key
@@ -62,6 +62,21 @@ Public Class ArchiveTests
         Globals.Config.LimitsManager.TimeInterval = 3600
         Measure("1014.2")
         Assert.Equal(1, Read("Measurements").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AFailedInsertIsNotReportedAsWritten()
+        Globals.Config.LimitsManager.Segregation = Config.LimitsConfig.WriteSegregation.Database
+        File.WriteAllBytes(DatabaseWriter.DatabaseDirectory & "\Measurements.mdb", {})
+        Dim written = False
+        Dim handler As DatabaseWriter.MeasureWritedEventHandler = Sub(item) written = True
+        AddHandler DatabaseWriter.MeasureWrited, handler
+        Try
+            Measure("1013.2")
+        Finally
+            RemoveHandler DatabaseWriter.MeasureWrited, handler
+        End Try
+        Assert.False(written)
     End Sub
 
     <Fact>
@@ -106,6 +121,8 @@ Public Class ArchiveTests
             Assert.Equal({Now.ToString("yyyy-MM-dd", CultureInfo.InvariantCulture)}, window.cmbFiles.Properties.Items.Cast(Of String)())
             Globals.Config.LimitsManager.Pressure.Upper.Value = 1005
             window.cmdShowMeasure.PerformClick()
+            ' The progress handler is let go once the limits are set.
+            Assert.Null(GetType(DatabaseWriter).GetField("CurrentLimitDelEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing))
             Assert.Equal({1, 0}, window.MainDS.Measurements.Rows.Cast(Of MainDS.MeasurementsRow)().Select(Function(r) r.PressureStatus))
             Assert.Equal(2, window.Chart1.Series("Pressure").Points.Count)
             Assert.Equal(998.0 - (1013.2 - 998.0) / 20, window.Chart1.ChartAreas("Pressure").AxisY.Minimum, 6)

@@ -97,5 +97,15 @@ Public Class ReadingTests
         Assert.Equal("45.1;1013.2;21.3;12.5;" & vbCrLf, Ask("GET" & vbCrLf))
         device.SetSensorsData(ProtocolTests.Response("4", "0", "12.5", "21.3", "45.1", "1013.2", "1"))
         Assert.Equal("THBR-Single DISCONNECTED" & vbCrLf, Ask("G" & vbCrLf))
+        ' An empty datagram gets no answer and leaves the server answering, and each answer's
+        ' socket is closed.
+        Using client As New UdpClient()
+            client.Send({}, 0, New IPEndPoint(IPAddress.Loopback, 4041))
+        End Using
+        Dim openFiles = Directory.GetFileSystemEntries("/proc/self/fd").Length
+        For i = 1 To 20
+            Ask("G" & vbCrLf)
+        Next
+        Assert.InRange(Directory.GetFileSystemEntries("/proc/self/fd").Length - openFiles, -20, 10)
     End Sub
 End Class

@@ -85,14 +85,14 @@ Public Class DatabaseWriter
             ' Inserts with the value DateVal
             Dim RowsAffected As Integer = oleDbCommand.ExecuteNonQuery()
 
-            ' LastMeasureTime advances only after a successful insert, so after a swallowed
-            ' failure the next reading tries again. MeasureWrited is raised either way.
+            ' LastMeasureTime advances and MeasureWrited is raised only after a successful
+            ' insert, so after a swallowed failure the next reading tries again.
             My.Settings.LastMeasureTime = Item.MeasureTime
             My.Settings.Save()
+            RaiseEvent MeasureWrited(Item)
         Catch ex As Exception
         End Try
         oleDbConnection.Close()
-        RaiseEvent MeasureWrited(Item)
     End Sub
 
     Private Function ToSQLDecimal(ByVal number As Double) As String
@@ -131,16 +131,14 @@ Public Class DatabaseWriter
         End Select
     End Function
     '
-    '           Not correct
     '           For "my work" weeks start with NUMBER=1 i.e. First week of Year is NUMBER=1
     ' 
     Public Function GetWeekOfYear() As Integer
-        ' Assigning the Double result to an Integer rounds rather than truncates, and Mod 7 is
-        ' never negative, so 1 is always added. Days 1 to 3 give 1, day 4 gives 2, and day 11
-        ' gives 3.
-        GetWeekOfYear = DateTime.Now.DayOfYear / 7
+        ' Whole weeks so far, plus 1 for a started one. Days 1 to 7 give 1, day 8 gives 2, and
+        ' day 15 gives 3.
+        GetWeekOfYear = DateTime.Now.DayOfYear \ 7
 
-        If (DateTime.Now.DayOfYear Mod 7 >= 0) Then
+        If (DateTime.Now.DayOfYear Mod 7 > 0) Then
             GetWeekOfYear += 1
         End If
 

@@ -768,6 +768,7 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Properties As RepositoryItemRange
         Public Property ToolTip As String = ""
         Public Property ToolTipTitle As String = ""
+        Public Property SuperTip As SuperToolTip
 
         Public Property EditValue As Object
             Get
