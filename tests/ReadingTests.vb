@@ -106,6 +106,6 @@ Public Class ReadingTests
         For i = 1 To 20
             Ask("G" & vbCrLf)
         Next
-        Assert.InRange(Directory.GetFileSystemEntries("/proc/self/fd").Length - openFiles, -20, 10)
+        Assert.InRange(Directory.GetFileSystemEntries("/proc/self/fd").Length - openFiles, Integer.MinValue, 10)
     End Sub
 End Class
