@@ -203,9 +203,9 @@ Public Class IxnebexCommands
     ''' Plain XOR of the bytes in the range, so byte order does not change the result and a zero
     ''' length returns 0.
     ''' </summary>
-    Public Shared Function ComputeCRC(bytes As Byte(), indexStart As Integer, lenght As Integer) As Byte
+    Public Shared Function ComputeCRC(bytes As Byte(), indexStart As Integer, length As Integer) As Byte
         Dim crc As Byte = 0
-        For i As Integer = indexStart To (lenght + indexStart) - 1
+        For i As Integer = indexStart To (length + indexStart) - 1
             crc = (crc Xor bytes(i))
         Next
         Return crc

@@ -231,7 +231,7 @@ Public Class frmIXNEBEX
         Me.Close()
     End Sub
 
-    Private Sub xfrmMain_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmIXNEBEX_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
         ' Only a user-initiated close asks for confirmation. Other close reasons proceed without a
         ' prompt.
@@ -347,8 +347,8 @@ Public Class frmIXNEBEX
     Private Sub cmdChartRealTimeShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdChartRealTimeShow.Click
         ' The chart runs its own ShowDialog loop on a new foreground thread, so it does not block
         ' this form and keeps the process alive while it is open.
-        Dim WezestThread As New Threading.Thread(AddressOf ThreadChartRealTimeShow)
-        WezestThread.Start()
+        Dim chartThread As New Threading.Thread(AddressOf ThreadChartRealTimeShow)
+        chartThread.Start()
     End Sub
 
     Private Sub ThreadChartRealTimeShow()

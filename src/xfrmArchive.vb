@@ -106,14 +106,14 @@ Public Class xfrmArchive
             pb.Show()
 
             ' Przypisujemy event zmiany progów i uruchamiamy ustawianie poszczególnych progów
-            AddHandler DatabaseWriter.CurrentLimitDel, AddressOf RaiseCurrentLimit
+            AddHandler DatabaseWriter.CurrentLimitDel, AddressOf ShowCurrentLimit
             ' Lets the progress bar paint before the limits pass starts on this thread.
             Application.DoEvents()
             ' The stop flag is shared and closing any archive form sets it, so it must be cleared
             ' before each run or the limits pass would stop at once.
             DatabaseWriter.przerwijSetCurrentLimits = False
             DatabaseWriter.SetCurrentLimits(Me.MainDS.Measurements)
-            RemoveHandler DatabaseWriter.CurrentLimitDel, AddressOf RaiseCurrentLimit
+            RemoveHandler DatabaseWriter.CurrentLimitDel, AddressOf ShowCurrentLimit
 
             ' Jeżeli dialog zamknięty - przerywamy
             If Me.IsDisposed Then Exit Sub
@@ -145,7 +145,7 @@ Public Class xfrmArchive
     ''' </summary>
     ''' <param name="Index"></param>
     ''' <remarks></remarks>
-    Private Sub RaiseCurrentLimit(ByVal Index As Integer)
+    Private Sub ShowCurrentLimit(ByVal Index As Integer)
         ' Refresh repaints at once, so the bar moves even while messages are not being handled.
         pb.Position = Index
         pb.Refresh()

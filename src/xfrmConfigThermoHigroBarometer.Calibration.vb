@@ -40,17 +40,16 @@ Partial Public Class xfrmConfigThermoHigroBarometer
             Exit Sub
         End If
         Try
-            Dim t1Offset As Double = ToDouble(tlstCalibrPrms.Nodes(0)("Value"))
-            Dim t1Value As Double = ToDouble(tlstCalibrPrms.Nodes(1)("Value"))
-            Dim t2Offset As Double = ToDouble(tlstCalibrPrms.Nodes(2)("Value"))
-            Dim t2Value As Double = ToDouble(tlstCalibrPrms.Nodes(3)("Value"))
+            Dim airOffset As Double = ToDouble(tlstCalibrPrms.Nodes(0)("Value"))
+            Dim humidityOffset As Double = ToDouble(tlstCalibrPrms.Nodes(1)("Value"))
+            Dim pressureOffset As Double = ToDouble(tlstCalibrPrms.Nodes(2)("Value"))
+            Dim waterOffset As Double = ToDouble(tlstCalibrPrms.Nodes(3)("Value"))
             If Configuration.Globals.Config.DirectModule Then
-                t2Value = ToDouble(tlstCalibrPrms.Nodes(3)("Value"))
                 ' Arguments go in this order, not in node order: the fourth node's value comes
                 ' first. Keep it matched to the command when the grid rows change.
-                Configuration.Globals.IXNEBEXWorker.Write(IxnebexCommands.DirectSetKalibracja(t2Value, t1Offset, t1Value, t2Offset))
+                Configuration.Globals.IXNEBEXWorker.Write(IxnebexCommands.DirectSetKalibracja(waterOffset, airOffset, humidityOffset, pressureOffset))
             Else
-                Configuration.Globals.IXNEBEXWorker.Write(IxnebexCommands.SetKalibracja(idCzujnika, t2Value, t1Offset, t1Value, t2Offset))
+                Configuration.Globals.IXNEBEXWorker.Write(IxnebexCommands.SetKalibracja(idCzujnika, waterOffset, airOffset, humidityOffset, pressureOffset))
             End If
 
         Catch ex As Exception

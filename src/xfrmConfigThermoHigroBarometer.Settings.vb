@@ -185,10 +185,10 @@ Partial Public Class xfrmConfigThermoHigroBarometer
     End Sub
 
     Private Sub SetLimit(ByVal bed As DevExpress.XtraEditors.ButtonEdit, ByRef l As Configuration.Config.LimitsConfig.Limit)
-        Dim nfi As String = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
+        Dim decimalSeparator As String = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
         ' Both comma and dot are turned into the current culture's separator, so "12,5" and "12.5"
         ' both parse as 12.5 under either culture.
-        l.Value = Double.Parse(bed.Text.Replace(",", nfi).Replace(".", nfi))
+        l.Value = Double.Parse(bed.Text.Replace(",", decimalSeparator).Replace(".", decimalSeparator))
 
         ' Button kind carries the enabled flag, as SetButtonEdit sets it: Left means enabled,
         ' Right means disabled.

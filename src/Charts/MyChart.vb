@@ -7,26 +7,26 @@ Namespace Charts
 Public Class MyChart
 
     ''' <summary>
-    ''' Draws a translucent band on the Y axis between the limit value and magicVal, and nothing
-    ''' when the limit is disabled. For example, a limit of 20 with magicVal 35 gives a band from 20
+    ''' Draws a translucent band on the Y axis between the limit value and bandEdge, and nothing
+    ''' when the limit is disabled. For example, a limit of 20 with bandEdge 35 gives a band from 20
     ''' that is 15 wide.
     ''' </summary>
-    Public Shared Sub SetStripLineY(ByVal area As ChartArea, ByVal limit As Limit, ByVal color As Color, ByVal magicVal As Double)
+    Public Shared Sub SetStripLineY(ByVal area As ChartArea, ByVal limit As Limit, ByVal color As Color, ByVal bandEdge As Double)
         If (limit.Enabled = False) Then
             Return
         End If
-        Dim tooLowStrip As New StripLine
-        tooLowStrip.BackColor = Color.FromArgb(32, color)
-        tooLowStrip.BorderColor = Color.FromArgb(128, color)
+        Dim strip As New StripLine
+        strip.BackColor = Color.FromArgb(32, color)
+        strip.BorderColor = Color.FromArgb(128, color)
         ' The band starts at the lower of the two values, so that the width below stays positive
         ' whichever side the limit is on.
-        If (limit.Value < magicVal) Then
-            tooLowStrip.IntervalOffset = limit.Value
+        If (limit.Value < bandEdge) Then
+            strip.IntervalOffset = limit.Value
         Else
-            tooLowStrip.IntervalOffset = magicVal
+            strip.IntervalOffset = bandEdge
         End If
-        tooLowStrip.StripWidth = Math.Abs(magicVal - limit.Value)
-        area.AxisY.StripLines.Add(tooLowStrip)
+        strip.StripWidth = Math.Abs(bandEdge - limit.Value)
+        area.AxisY.StripLines.Add(strip)
     End Sub
 
     ''' <summary>

@@ -203,12 +203,12 @@ Public Class DatabaseWriter
     ''' row count before each row. Stopping early leaves the earlier rows updated and the rest
     ''' unchanged.
     ''' </summary>
-    Public Shared Sub SetCurrentLimits(ByVal x As MainDS.MeasurementsDataTable)
+    Public Shared Sub SetCurrentLimits(ByVal measurements As MainDS.MeasurementsDataTable)
         Dim row As MainDS.MeasurementsRow = Nothing
         Dim index As Integer = 0
         Dim limits As Configuration.Config.LimitsConfig = Configuration.Globals.Config.LimitsManager
 
-        For Each row In x.Rows
+        For Each row In measurements.Rows
             index += 1
             RaiseEvent CurrentLimitDel(index)
 

@@ -29,8 +29,8 @@ Public Class ThermoHigroBarometerRendatro
     Private oncePostgres As Boolean = True
     Public Overrides Function SetSensorsData(ByVal sensorsData() As Byte) As Boolean
         Dim ack As Boolean = False
-        Dim RemarkScalePosition As String = System.Text.Encoding.ASCII.GetString(sensorsData).Replace(vbTab, ";")
-        Dim msg = String.Format("IN  Response: {0}", RemarkScalePosition)
+        Dim response As String = System.Text.Encoding.ASCII.GetString(sensorsData).Replace(vbTab, ";")
+        Dim msg = String.Format("IN  Response: {0}", response)
         DebugSupport.OnOdebrany(msg)
         System.Diagnostics.Debug.Print(msg)
         Dim wilg As Double
@@ -276,11 +276,11 @@ Public Class ThermoHigroBarometerRendatro
         Return Nothing
     End Function
 
-    Private Function GetCRC(ByVal bytes() As Byte, ByVal indexStart As Integer, ByVal lenght As Integer) As Byte
+    Private Function GetCRC(ByVal bytes() As Byte, ByVal indexStart As Integer, ByVal length As Integer) As Byte
         Dim CRC As Byte = 0
-        ' XOR of every byte from indexStart through indexStart + lenght - 1. A zero length returns
+        ' XOR of every byte from indexStart through indexStart + length - 1. A zero length returns
         ' 0, and a range running past the array throws.
-        For i As Integer = indexStart To lenght + indexStart - 1
+        For i As Integer = indexStart To length + indexStart - 1
             CRC = CRC Xor bytes(i)
         Next
         Return CRC
@@ -294,18 +294,18 @@ Public Class ThermoHigroBarometerRendatro
         If cachedQuery.Length > 0 Then Return cachedQuery
 
         Try
-            Dim ConvertToString As Encoding = System.Text.Encoding.ASCII
+            Dim ascii As Encoding = System.Text.Encoding.ASCII
 
             Dim CrcHex As String
             Dim pomiaryQuery As Byte() = New Byte(10) {}
 
             pomiaryQuery(0) = Byte.Parse("06", Globalization.NumberStyles.AllowHexSpecifier) '0x06 - SOH (Start-of-Header)
             CrcHex = BitConverter.ToString(New Byte() {&HFF}) '0xFF
-            pomiaryQuery(1) = ConvertToString.GetBytes(CrcHex)(0) '8 bitowa wartość ze znakiem to alias MODULE ADDRESS ->0xFF. Wartość ta umożlwia dowolną adresację.
-            pomiaryQuery(2) = ConvertToString.GetBytes(CrcHex)(1) '8 bitowa wartość ze znakiem to alias MODULE ADDRESS ->0xFF. Wartość ta umożlwia dowolną adresację.
-            pomiaryQuery(3) = ConvertToString.GetBytes("5")(0) ' Zapytanie o wynik pomiaru
+            pomiaryQuery(1) = ascii.GetBytes(CrcHex)(0) '8 bitowa wartość ze znakiem to alias MODULE ADDRESS ->0xFF. Wartość ta umożlwia dowolną adresację.
+            pomiaryQuery(2) = ascii.GetBytes(CrcHex)(1) '8 bitowa wartość ze znakiem to alias MODULE ADDRESS ->0xFF. Wartość ta umożlwia dowolną adresację.
+            pomiaryQuery(3) = ascii.GetBytes("5")(0) ' Zapytanie o wynik pomiaru
             pomiaryQuery(4) = Byte.Parse("09", Globalization.NumberStyles.AllowHexSpecifier) ' 0x09 - TAB
-            pomiaryQuery(5) = ConvertToString.GetBytes("0")(0) '/ Musi być zawsze 0
+            pomiaryQuery(5) = ascii.GetBytes("0")(0) '/ Musi być zawsze 0
             pomiaryQuery(6) = Byte.Parse("09", Globalization.NumberStyles.AllowHexSpecifier) ' 0x09 - TAB
             ' The checksum covers bytes 0 to 6, including the start byte. For this frame, 06 46 46
             ' 35 09 30 09 XOR to 0x03, so bytes 7 and 8 become the ASCII characters "03".
@@ -313,8 +313,8 @@ Public Class ThermoHigroBarometerRendatro
             ' For a single byte, BitConverter.ToString yields exactly two uppercase hex digits
             ' with no dash, which is why only indexes 0 and 1 are read.
             CrcHex = BitConverter.ToString(CRC)
-            pomiaryQuery(7) = ConvertToString.GetBytes(CrcHex)(0)
-            pomiaryQuery(8) = ConvertToString.GetBytes(CrcHex)(1)
+            pomiaryQuery(7) = ascii.GetBytes(CrcHex)(0)
+            pomiaryQuery(8) = ascii.GetBytes(CrcHex)(1)
             pomiaryQuery(9) = Byte.Parse("0D", Globalization.NumberStyles.AllowHexSpecifier) ' end 0x0D - CR
             pomiaryQuery(10) = Byte.Parse("0A", Globalization.NumberStyles.AllowHexSpecifier) ' end 0x0A - LF
 
