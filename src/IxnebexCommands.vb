@@ -36,8 +36,7 @@ Public Class IxnebexCommands
                         }
         ' The constructor takes year, month, day, so the array is read out of order. An impossible
         ' date such as day 0 throws here.
-        Dim r As New DateTime(it(2), it(1), it(0), it(3), it(4), it(5))
-        Return r
+        Return New DateTime(it(2), it(1), it(0), it(3), it(4), it(5))
     End Function
 
 #Region "21h - Zegar RTC"
@@ -181,8 +180,8 @@ Public Class IxnebexCommands
         Dim ascii As Encoding = Encoding.ASCII
         ' The trailing tab means the last field is also tab-terminated, so a frame with no fields
         ' still ends in one tab.
-        Dim request As Object = (String.Join(vbTab, commands) + vbTab)
-        Dim nextRequest As Object = ascii.GetString(New [Byte]() {6}) + "FF" + request
+        Dim request As String = String.Join(vbTab, commands) + vbTab
+        Dim nextRequest As String = ascii.GetString(New [Byte]() {6}) + "FF" + request
         Dim r As Byte() = ascii.GetBytes(nextRequest)
         ' The checksum covers the prefix byte, "FF" and the body with its trailing tab, but not
         ' itself or the CR LF, so it must be computed before those are appended.
@@ -191,9 +190,9 @@ Public Class IxnebexCommands
         Dim strRequest As String = nextRequest + hexCrc + vbCr + vbLf
 
         ' Tabs become ";" only in the log text; the returned bytes keep the tabs.
-        Dim [of] As Object = String.Format("OUT Request : {0}", strRequest.Replace(vbTab, ";"))
-        DebugSupport.OnWyslany([of])
-        Debug.Print([of])
+        Dim msg As String = String.Format("OUT Request : {0}", strRequest.Replace(vbTab, ";"))
+        DebugSupport.OnWyslany(msg)
+        Debug.Print(msg)
         Return ascii.GetBytes(strRequest)
     End Function
 
@@ -206,7 +205,7 @@ Public Class IxnebexCommands
     Public Shared Function ComputeCRC(bytes As Byte(), indexStart As Integer, length As Integer) As Byte
         Dim crc As Byte = 0
         For i As Integer = indexStart To (length + indexStart) - 1
-            crc = (crc Xor bytes(i))
+            crc = crc Xor bytes(i)
         Next
         Return crc
     End Function
@@ -224,7 +223,7 @@ Public Class IxnebexCommands
     ''' kept, so -1 gives "FF".
     ''' </summary>
     Public Shared Function ToHexAlign2(ByVal value As Integer) As String
-        Dim v As Byte = CByte((value And 255))
+        Dim v As Byte = CByte(value And 255)
         Return Convert.ToString(v, 16).PadLeft(2, "0").ToUpperInvariant()
     End Function
 

@@ -31,7 +31,7 @@ Public Class PostgreSQL
     ''' previous map is replaced, and CanInsert is true only if at least one sensor was mapped.
     ''' </summary>
     Public Shared Function SetCzujniki(ParamArray czujniki() As Integer) As Integer
-        Dim czujnikiID As Object = New Generic.Dictionary(Of Integer, Integer)
+        Dim czujnikiID As New Generic.Dictionary(Of Integer, Integer)
 
         For Each nr_czujnika As Integer In czujniki
             Dim id As Integer = 0
@@ -56,7 +56,7 @@ Public Class PostgreSQL
         sql.AppendFormat("insert into {0} (urzadzenia_id, dataczas_pomiaru, wilgotnosc, cisnienie, temperatura_powietrza, temperatura_wody) ", tabelaPomiary)
         sql.Append("values (:urzadzenia_id, :dataczas_pomiaru, :wilgotnosc, :cisnienie, :temperatura_powietrza, :temperatura_wody)")
 
-        Using command As Object = New NpgsqlCommand(sql.ToString, OpenConnection)
+        Using command As New NpgsqlCommand(sql.ToString, OpenConnection)
             command.Parameters.AddWithValue(":urzadzenia_id", id_czujnika)
             ' The timestamp is this machine's local time at insert, not the reading time.
             command.Parameters.AddWithValue(":dataczas_pomiaru", Now)
@@ -65,8 +65,7 @@ Public Class PostgreSQL
             command.Parameters.AddWithValue(":temperatura_powietrza", tempPowietrza)
             command.Parameters.AddWithValue(":temperatura_wody", tempWody)
 
-            Dim rowCount As Object = command.ExecuteNonQuery
-            Return rowCount > 0
+            Return command.ExecuteNonQuery > 0
         End Using
     End Function
     Public Shared ReadOnly Property CanInsert As Boolean
@@ -81,8 +80,8 @@ Public Class PostgreSQL
     Public Shared Function TryGetDeviceID(IPorAny As String, ByRef id As Integer) As Boolean
         id = -1
         'Wyszukiwanie urządzenia
-        Dim sql As Object = String.Format("select urzadzenia_id from {0} where {0}.urzadzenie_ip = :urzadzenie_ip", tabelaUrzadzenia)
-        Using cmd As Object = New NpgsqlCommand(sql, OpenConnection)
+        Dim sql As String = String.Format("select urzadzenia_id from {0} where {0}.urzadzenie_ip = :urzadzenie_ip", tabelaUrzadzenia)
+        Using cmd As New NpgsqlCommand(sql, OpenConnection)
             cmd.Parameters.AddWithValue(":urzadzenie_ip", IPorAny)
             Try
                 Dim result As Object = cmd.ExecuteScalar()
@@ -103,10 +102,10 @@ Public Class PostgreSQL
     Public Shared Function InsertDevice(IPorAny As String, nr_czujnika As Integer) As Integer
         ' nr_czujnika is an Integer, so formatting it into the SQL yields only digits. The name
         ' goes in as a parameter.
-        Dim sql As Object = String.Format("insert into {0} (urzadzenie_ip,nr_czujnika) values (:urzadzenie_ip,{1})", tabelaUrzadzenia, nr_czujnika)
+        Dim sql As String = String.Format("insert into {0} (urzadzenie_ip,nr_czujnika) values (:urzadzenie_ip,{1})", tabelaUrzadzenia, nr_czujnika)
         InsertDevice = -1 'Nieudane dopisanie
 
-        Using cmd As Object = New NpgsqlCommand(sql, OpenConnection)
+        Using cmd As New NpgsqlCommand(sql, OpenConnection)
             cmd.Parameters.AddWithValue(":urzadzenie_ip", IPorAny)
             If cmd.ExecuteNonQuery = 1 Then 'Udane dopisanie
                 ' Reads the new key back by name into the return value. The result stays -1 if

@@ -26,8 +26,7 @@ Friend Class Program
 
     ' PolishLocalizer reads Globals.Lang on each call. Lang must therefore be loaded before any
     ' localized text is requested.
-    Dim polish As New PolishLocalizer()
-    DevExpress.XtraEditors.Controls.Localizer.Active = polish
+    DevExpress.XtraEditors.Controls.Localizer.Active = New PolishLocalizer()
     DevExpress.XtraReports.Localization.ReportLocalizer.Active = New ReportDesignerLocalizerPL()
     DevExpress.XtraPrinting.Localization.PreviewLocalizer.Active = New ReportPreviewLocalizerPL()
 

@@ -133,7 +133,6 @@ Public Class xfrmArchive
             MyChart.SetAreaScale(Chart1, Chart1.Series("Air"), dt, Limit.AirThemperature, 0)
             MyChart.SetAreaScale(Chart1, Chart1.Series("Water"), dt, Limit.WaterThemperature, 0)
 
-            Limit = Nothing
             ' dopasowujemy szerokość kolumn
             GridViewMeasure.BestFitColumns()
         End If
@@ -217,8 +216,6 @@ Public Class xfrmArchive
 
         MyChart.SetStripLineY(Chart1.ChartAreas("Humidity"), Limit.Humidity.Lower, Color.Red, 0)
         MyChart.SetStripLineY(Chart1.ChartAreas("Humidity"), Limit.Humidity.Upper, Color.Orange, 100)
-
-        Limit = Nothing
     End Sub
 
     ''' <summary>

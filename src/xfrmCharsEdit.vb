@@ -49,7 +49,6 @@ Public Class xfrmCharsEdit
     Sub LoadList()
         Dim i As Integer = 0
         For i = 0 To 255
-            Dim str As String = Chr(i)
             Dim itm As New MyItem(i)
             itm.Idx = ListBoxControl1.Items.Add(itm.Text)
             Coll.Add(itm.Text, itm)
@@ -68,7 +67,7 @@ Public Class xfrmCharsEdit
     End Sub
 
     Private Sub cmdDel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdDel.Click
-        ListBoxControl2.Items.RemoveAt(CInt(ListBoxControl2.SelectedIndex))
+        ListBoxControl2.Items.RemoveAt(ListBoxControl2.SelectedIndex)
     End Sub
 
     Private Sub ListBoxControl2_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ListBoxControl2.SelectedIndexChanged

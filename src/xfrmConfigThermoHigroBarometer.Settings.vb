@@ -104,15 +104,15 @@ Partial Public Class xfrmConfigThermoHigroBarometer
             ' offset is Data(2), and air, humidity and pressure are Data(3..5). Otherwise the
             ' sensor id is Data(2), water is Data(3), and the others are Data(4..6).
             If Configuration.Globals.Config.DirectModule Then
-                Dim node = tlstCalibrPrms.AppendNode(New Object() {frame.Address, "Air temp. offset", Configuration.Globals.Lang.GetText("Air temp. correction"), frame.Data(3)}, -1)
-                node = tlstCalibrPrms.AppendNode(New Object() {frame.Address, "Humidity offset", Configuration.Globals.Lang.GetText("Humidity correction"), frame.Data(4)}, -1)
-                node = tlstCalibrPrms.AppendNode(New Object() {frame.Address, "Pressure offset", Configuration.Globals.Lang.GetText("Pressure correction"), frame.Data(5)}, -1)
-                node = tlstCalibrPrms.AppendNode(New Object() {frame.Address, "Water temp. offset", Configuration.Globals.Lang.GetText("Water temp. correction"), frame.Data(2)}, -1)
+                tlstCalibrPrms.AppendNode(New Object() {frame.Address, "Air temp. offset", Configuration.Globals.Lang.GetText("Air temp. correction"), frame.Data(3)}, -1)
+                tlstCalibrPrms.AppendNode(New Object() {frame.Address, "Humidity offset", Configuration.Globals.Lang.GetText("Humidity correction"), frame.Data(4)}, -1)
+                tlstCalibrPrms.AppendNode(New Object() {frame.Address, "Pressure offset", Configuration.Globals.Lang.GetText("Pressure correction"), frame.Data(5)}, -1)
+                tlstCalibrPrms.AppendNode(New Object() {frame.Address, "Water temp. offset", Configuration.Globals.Lang.GetText("Water temp. correction"), frame.Data(2)}, -1)
             Else
-                Dim node = tlstCalibrPrms.AppendNode(New Object() {frame.Data(2), "Temperature offset", Configuration.Globals.Lang.GetText("Temperature correction"), frame.Data(4)}, -1)
-                node = tlstCalibrPrms.AppendNode(New Object() {frame.Data(2), "Humidity offset", Configuration.Globals.Lang.GetText("Humidity correction"), frame.Data(5)}, -1)
-                node = tlstCalibrPrms.AppendNode(New Object() {frame.Data(2), "Pressure offset", Configuration.Globals.Lang.GetText("Pressure correction"), frame.Data(6)}, -1)
-                node = tlstCalibrPrms.AppendNode(New Object() {frame.Data(2), "Water temp. offset", Configuration.Globals.Lang.GetText("Water temp. correction"), frame.Data(3)}, -1)
+                tlstCalibrPrms.AppendNode(New Object() {frame.Data(2), "Temperature offset", Configuration.Globals.Lang.GetText("Temperature correction"), frame.Data(4)}, -1)
+                tlstCalibrPrms.AppendNode(New Object() {frame.Data(2), "Humidity offset", Configuration.Globals.Lang.GetText("Humidity correction"), frame.Data(5)}, -1)
+                tlstCalibrPrms.AppendNode(New Object() {frame.Data(2), "Pressure offset", Configuration.Globals.Lang.GetText("Pressure correction"), frame.Data(6)}, -1)
+                tlstCalibrPrms.AppendNode(New Object() {frame.Data(2), "Water temp. offset", Configuration.Globals.Lang.GetText("Water temp. correction"), frame.Data(3)}, -1)
             End If
             tlstCalibrPrms.EndUnboundLoad()
             tlstCalibrPrms.BestFitColumns()

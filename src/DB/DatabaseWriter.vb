@@ -54,16 +54,15 @@ Public Class DatabaseWriter
         '
         '           Query string
         '
-        Dim StringBuilder As New StringBuilder
-        Dim tableName As String = String.Empty
-        StringBuilder.Append("INSERT INTO Measurements (MeasureTime, Pressure, Humidity, AirTemperature, WaterTemperature, PressureStatus, HumidityStatus, AirTempStaus, WaterTempStatus) ")
+        Dim query As New StringBuilder
+        query.Append("INSERT INTO Measurements (MeasureTime, Pressure, Humidity, AirTemperature, WaterTemperature, PressureStatus, HumidityStatus, AirTempStaus, WaterTempStatus) ")
         ' OLE DB binds ? placeholders by position, not by name, so parameters must be added in the
         ' same order as this column list.
-        StringBuilder.Append("VALUES (?,?,?,?,?,?,?,?,?)")
+        query.Append("VALUES (?,?,?,?,?,?,?,?,?)")
         '
         '           Build oleDbCommand
         '
-        Dim oleDbCommand As New OleDbCommand(StringBuilder.ToString, oleDbConnection)
+        Dim oleDbCommand As New OleDbCommand(query.ToString, oleDbConnection)
         oleDbCommand.Parameters.Add("@DateVal", OleDbType.Date).Value = Item.MeasureTime
         With Item
             oleDbCommand.Parameters.Add("@Pressure", OleDbType.Double).Value = .Pressure
@@ -83,7 +82,7 @@ Public Class DatabaseWriter
 
         Try
             ' Inserts with the value DateVal
-            Dim RowsAffected As Integer = oleDbCommand.ExecuteNonQuery()
+            oleDbCommand.ExecuteNonQuery()
 
             ' LastMeasureTime advances and MeasureWrited is raised only after a successful
             ' insert, so after a swallowed failure the next reading tries again.
