@@ -181,7 +181,7 @@ Public Class IxnebexCommands
         ' The trailing tab means the last field is also tab-terminated, so a frame with no fields
         ' still ends in one tab.
         Dim request As String = String.Join(vbTab, commands) + vbTab
-        Dim nextRequest As String = ascii.GetString(New [Byte]() {6}) + "FF" + request
+        Dim nextRequest As String = ascii.GetString(New [Byte]() {EnDirection.Request}) + "FF" + request
         Dim r As Byte() = ascii.GetBytes(nextRequest)
         ' The checksum covers the prefix byte, "FF" and the body with its trailing tab, but not
         ' itself or the CR LF, so it must be computed before those are appended.

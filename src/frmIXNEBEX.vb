@@ -330,7 +330,7 @@ Public Class frmIXNEBEX
 
     Private Sub tbcOpacity_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbcOpacity.EditValueChanged
         ' Values below the track bar minimum of 30 are ignored.
-        If tbcOpacity.Value < 30 Then
+        If tbcOpacity.Value < tbcOpacity.Properties.Minimum Then
             Return
         End If
         ' Maps 30–100 to 0.3–1.0, so 75 gives 0.75. Every change is saved at once.
