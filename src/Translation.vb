@@ -565,7 +565,7 @@ Public Class Translation
 		' VB copies a property passed ByRef back after the call, so Translate(ctrl.Text) updates
 		' the control. Empty or Nothing text is left alone and never added to the dictionary.
 		stringProperty = GetText(stringProperty)
-		Return stringProperty.ToString()
+		Return stringProperty
 
 	End Function
 
@@ -580,7 +580,7 @@ Public Class Translation
 		End If
 
 		stringProperty = GetText(stringProperty, [default])
-		Return stringProperty.ToString()
+		Return stringProperty
 
 	End Function
 

@@ -27,7 +27,7 @@ Partial Public Class xfrmConfigThermoHigroBarometer
             cmbManufacturer.Text = .IXNEBEX.Manufacturer.ToString
             txtDeviceName.Text = .IXNEBEX.DeviceName
             txtDeviceSerial.Text = .IXNEBEX.DeviceSerial
-            cmbSerialPort.Text = .IXNEBEX.SerialPortName.ToString
+            cmbSerialPort.Text = .IXNEBEX.SerialPortName
             cmbSerialSpeed.Text = .IXNEBEX.SerialPortSpeed.ToString
             chkEnabledPressure.Checked = .IXNEBEX.EnabledPressure
             chkEnabledHumidity.Checked = .IXNEBEX.EnabledHumidity
